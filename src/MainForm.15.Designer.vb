@@ -1,0 +1,62 @@
+Partial Class MainForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BPPWM8 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BP56But As System.Windows.Forms.Button
+    Friend WithEvents BPPWM5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents BPPWM6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents BattNegOUT As System.Windows.Forms.Label
+    Friend WithEvents EndDischargeLabel As System.Windows.Forms.Label
+    Friend WithEvents EndDischargeList As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents CyclesMOUT As System.Windows.Forms.Label
+    Friend WithEvents CellDetectMinVLabel As System.Windows.Forms.Label
+    Friend WithEvents CellDetectMinVList As System.Windows.Forms.ComboBox
+    Friend WithEvents AutoDetectMaxVList As System.Windows.Forms.ComboBox
+    Friend WithEvents AutoDetectMaxVLabel As System.Windows.Forms.Label
+    Friend WithEvents SupplyCutOffList As System.Windows.Forms.ComboBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents DSCHPWMBut As System.Windows.Forms.Button
+    Friend WithEvents ManualDSCHPWM As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Inc5mALabel As System.Windows.Forms.Label
+    Friend WithEvents Inc5mAList As System.Windows.Forms.ComboBox
+    Friend WithEvents CoolDownLabel As System.Windows.Forms.Label
+    Friend WithEvents CoolDownList As System.Windows.Forms.ComboBox
+    Friend WithEvents NodeChargingOUT As System.Windows.Forms.Label
+    Friend WithEvents EuropeanDecimal As System.Windows.Forms.CheckBox
+    Friend WithEvents CellDecimals As System.Windows.Forms.ComboBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CellsMPanel As System.Windows.Forms.Panel
+    Friend WithEvents PowerStatusMOUT As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents EndBut As System.Windows.Forms.Button
+    Friend WithEvents QuietCharging As System.Windows.Forms.CheckBox
+    Friend WithEvents MeasuredDutyOUT As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Debug316OUT As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Debug216OUT As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents TabWeb As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridWeb As System.Windows.Forms.DataGridView
+    Friend WithEvents TabData As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents FileClose As System.Windows.Forms.MenuItem
+    Friend WithEvents FileSave As System.Windows.Forms.MenuItem
+    Friend WithEvents TabErrorLog As System.Windows.Forms.TabPage
+    Friend WithEvents DataGridErrors As System.Windows.Forms.DataGridView
+    Friend WithEvents PresetDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DownloadErrorsBut As System.Windows.Forms.Button
+    Friend WithEvents LCDDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ErrorLogBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents DataSetLog As Global.FENVOVO.DataSetLog
+    Friend WithEvents ErrorLogFilter As System.Windows.Forms.ComboBox
+    Friend WithEvents DeleteDataGridViewCheckBoxColumn1 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents ColdWeatherVoltsLabel As System.Windows.Forms.Label
+    Friend WithEvents ColdWeatherVoltsList As System.Windows.Forms.ComboBox
+    Friend WithEvents PresetsChangedOUT As System.Windows.Forms.Label
+    Friend WithEvents GraphingUpdate As System.Windows.Forms.MenuItem
+    Friend WithEvents Update1Sec As System.Windows.Forms.MenuItem
+
+End Class
