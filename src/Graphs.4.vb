@@ -12,8 +12,6 @@ Imports System.Deployment.Application
 Partial Public Class Graphs
     Inherits System.Windows.Forms.Form
 
-    Const B_Margin As Single = 200.0!   'page margins set at top-bottom of graph screens
-    Const T_Margin As Single = 40.0!
 
     '*******************************************************************************************
     'Format resistance values ******************************************************************

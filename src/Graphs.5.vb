@@ -9,8 +9,6 @@ Partial Public Class Graphs
 
     Inherits System.Windows.Forms.Form
 
-    Const B_Margin As Single = 200.0
-    Const T_Margin As Single = 40.0
 
 
 

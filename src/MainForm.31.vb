@@ -99,7 +99,7 @@ Partial Public Class MainForm
             ' The ±0.0001 margin absorbs rounding in the summed Single at both bounds.
             If ((ThisVal >= (ChargeVoltsMin - 0.0001)) And (ThisVal <= (ChargeVoltsMax + 0.0001))) Then
                 ReDim Preserve LoadChargeVoltsRange(J)
-                LoadChargeVoltsRange(J) = Format(ThisVal, "0.000V")
+                LoadChargeVoltsRange.SetValue(Format(ThisVal, "0.000V"), J)
                 J = J + 1
             End If
             ' 100/20000 is 0.005 V, the same scale used by LoadChargeVoltsVal and SaveChargeVolts.
@@ -209,7 +209,7 @@ Partial Public Class MainForm
         For I = 1 To (2 ^ 9)
             If (ThisVal >= (DischargeVoltsMin - 0.0001)) And (ThisVal <= (DischargeVoltsMax + 0.0001)) Then
                 ReDim Preserve LoadDischargeVoltsRange(J)
-                LoadDischargeVoltsRange(J) = Format(ThisVal, "0.00V")
+                LoadDischargeVoltsRange.SetValue(Format(ThisVal, "0.00V"), J)
                 J = J + 1
             End If
             ThisVal = ThisVal + 0.01F
@@ -355,9 +355,9 @@ Partial Public Class MainForm
             If (ThisVal >= -0.0001) And (ThisVal <= (21 + 0.0001)) And (ThisVal <= K) Then
                 ReDim Preserve LoadCellsRange(Q)
                 If ThisVal = 0 Then
-                    LoadCellsRange(Q) = Cells0Str
+                    LoadCellsRange.SetValue(Cells0Str, Q)
                 Else
-                    LoadCellsRange(Q) = Format(ThisVal, CellsFormat)
+                    LoadCellsRange.SetValue(Format(ThisVal, CellsFormat), Q)
                 End If
                 Q = Q + 1
             End If
@@ -365,7 +365,7 @@ Partial Public Class MainForm
         Next I
         ' Replaces the plural text for one cell. This needs a limit of at least 1 so that entry 1
         ' exists.
-        LoadCellsRange(1) = "1 Cell Only"
+        LoadCellsRange.SetValue("1 Cell Only", 1)
     End Function
 
     Public Function LoadCellsText() As String
@@ -438,9 +438,9 @@ Partial Public Class MainForm
         For I = 1 To (2 ^ 3)
             ReDim Preserve LoadStartPacksRange(Q)
             If ThisVal = 1 Then
-                LoadStartPacksRange(Q) = "None"
+                LoadStartPacksRange.SetValue("None", Q)
             Else
-                LoadStartPacksRange(Q) = Format(ThisVal, "0") & "P"
+                LoadStartPacksRange.SetValue(Format(ThisVal, "0") & "P", Q)
             End If
             Q = Q + 1
             ThisVal = ThisVal + 1
@@ -733,9 +733,9 @@ Partial Public Class MainForm
             If (ThisVal >= 0.0099F) And (ThisVal <= 40.0001) Then
                 ReDim Preserve LoadDischargeAmpsRange(J)
                 If ThisVal < 0.99999 Then
-                    LoadDischargeAmpsRange(J) = Format((ThisVal * 1000), "0mA")
+                    LoadDischargeAmpsRange.SetValue(Format((ThisVal * 1000), "0mA"), J)
                 Else
-                    LoadDischargeAmpsRange(J) = Format(ThisVal, "0.00A")
+                    LoadDischargeAmpsRange.SetValue(Format(ThisVal, "0.00A"), J)
                 End If
                 J = J + 1
             End If

@@ -4,7 +4,6 @@ Partial Public Class MainForm
 	Inherits System.Windows.Forms.Form
 	
     Private Const B1MaxAmpsMax As Single = 14.0#
-    Private Const BalanceStartVoltsStp As Single = 0.1
 
     Private Const AutoAmpsMode0Str As String = "Fuel Based"
     Private Const AutoAmpsMode1Str As String = "Fuel / I.R. Based"
@@ -23,9 +22,6 @@ Partial Public Class MainForm
     Private Const CoolDown13Str As String = "60 min"
     Private Const CoolDown14Str As String = "120 min"
     Private Const CoolDown15Str As String = "180 min"
-    Private Const CVTimeout5Val As Single = 120.0#
-    Private Const CVTimeout6Val As Single = 240.0#
-    Private Const CVTimeout7Val As Single = 480.0#
 
     Private Const VersionFormat As String = "V0.00"
 
@@ -172,9 +168,9 @@ Partial Public Class MainForm
                 If Work < 1 Then
                     ' Below 1 A the text is in milliamps, e.g. 0.25 gives "250mA". SaveMaxAutoAmps
                     ' matches that text literally.
-                    LoadMaxAutoAmpsRange(ICnt) = Format(Work * 1000, "0mA")
+                    LoadMaxAutoAmpsRange.SetValue(Format(Work * 1000, "0mA"), ICnt)
                 Else
-                    LoadMaxAutoAmpsRange(ICnt) = Format(Work, "0A")
+                    LoadMaxAutoAmpsRange.SetValue(Format(Work, "0A"), ICnt)
                 End If
                 ICnt = ICnt + 1
             End If
@@ -380,9 +376,9 @@ Partial Public Class MainForm
             If Work >= -0.000001 And Work <= Max + 0.000001 Then
                 ReDim Preserve LoadStartAutoAmpsRange(ICnt)
                 If Work < 1 Then
-                    LoadStartAutoAmpsRange(ICnt) = Format(Work * 1000, "0mA")
+                    LoadStartAutoAmpsRange.SetValue(Format(Work * 1000, "0mA"), ICnt)
                 Else
-                    LoadStartAutoAmpsRange(ICnt) = Format(Work, "0A")
+                    LoadStartAutoAmpsRange.SetValue(Format(Work, "0A"), ICnt)
                 End If
                 ICnt = ICnt + 1
             End If

@@ -15,7 +15,6 @@ Partial Public Class MainForm
     ''' word.
     ''' </summary>
     Const FuelTableStp = 0.0011111111!
-    Const FuelTableMax = 4.35!
 
 #Region "Preset Functions"
 

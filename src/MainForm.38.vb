@@ -10,11 +10,6 @@ Partial Public Class MainForm
     ''' </summary>
     Private Const BalanceStartVoltsStp As Single = 0.1F
     ''' <summary>
-    ''' LoadColdWeatherVoltsVal also returns this for cold-weather code 2, so changing it moves that
-    ''' voltage too.
-    ''' </summary>
-    Private Const LowVoltRestoreStp As Single = 0.15F
-    ''' <summary>
     ''' Both the range list and the text reader use this format, so a stored value shows the same
     ''' string in both.
     ''' </summary>

@@ -1,7 +1,6 @@
 Partial Public Class MainForm
     Inherits Form
 
-    Const CVTimeout5Val As Single = 2 * 60
 
     Public Sub CheckSafetyFirst(ByVal EPNum As Short)
         ' check that all the safety screens are at the top of the screen list

@@ -463,7 +463,6 @@ Partial Public Class MainForm
 
 #End Region
 #Region "Open Preset to Temp"
-    Public Const TotalPresets As Single = 75.0F
 
 
     ''' <summary>

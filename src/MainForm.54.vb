@@ -3,10 +3,6 @@ Partial Public Class MainForm
 
     Public Const TotalPresets As Single = 75       'Current Total Presets.
 
-    ''' <summary>
-    ''' MoveScreenFrom holds the slot a drag started from, and -1000 while no drag is in progress.
-    ''' </summary>
-    Dim MoveScreenFrom As Short
 
 #Region "Tooltips"
 

@@ -7,11 +7,7 @@ Partial Public Class MainForm
 
 #End Region
 
-    Private PresetInitY() As Integer
-    Private PresetInitParent() As Control
-    Private PresetInitLen As Int16
 
-    Private MovePresetFrom As Int16
 
     ''' <summary>
     ''' Each number passed is the T suffix plus 25, so T24 gives 49 and T50 gives 75.

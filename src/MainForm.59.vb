@@ -6,7 +6,6 @@ Imports System.Security.Cryptography
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Const OEMPassword1 As String = "Lormenex 6s"
 
     Public Shared WebGraph As Boolean
 

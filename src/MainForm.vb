@@ -113,7 +113,7 @@ Partial Public Class MainForm
     Dim AmpHours(16) As Single
     Dim AmpHoursIN(16) As Single
     Dim WattHours(16) As Single
-    Dim Packs(16) As Short
+    Public Packs(16) As Short
     Dim VROffset(16) As Single
     Dim Cell1VR(16) As Single
     Dim Cell2VR(16) As Single
@@ -130,7 +130,7 @@ Partial Public Class MainForm
     Dim Debug4(16) As Short
     Dim Chem8(16) As Short
     Dim CH1CELLS(16) As Short
-    Dim Mode(16) As Short
+    Public Mode(16) As Short
     Dim Debug1(16) As Integer
     Dim Debug2(16) As Integer
     Dim Debug3(16) As Integer
