@@ -1,0 +1,63 @@
+Imports System.Reflection
+
+' The Graphs window of the program's MainForm: the View menu picks and draws the chart, and the
+' zoom stack that a drag (MouseUp) pushes is stepped back by Zoom Undo and cleared by Zoom Full.
+Public Class GraphsTests
+    Private Shared Function Win() As FENVOVO.Graphs
+        Return FENVOVO.My.MyProject.Forms.MainForm.GraphsWin
+    End Function
+
+    Private Shared Function Fld(ByVal g As FENVOVO.Graphs, ByVal name As String) As Object
+        Return GetType(FENVOVO.Graphs).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)
+    End Function
+
+    Private Shared Sub SetFld(ByVal g As FENVOVO.Graphs, ByVal name As String, ByVal value As Object)
+        GetType(FENVOVO.Graphs).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(g, value)
+    End Sub
+
+    ' A drag that ends at (x2, y2) after starting at (x1, y1), in chart units, as MouseMove leaves it.
+    Private Shared Sub Drag(ByVal g As FENVOVO.Graphs, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
+        SetFld(g, "UpperLeft_X", x1)
+        SetFld(g, "UpperLeft_Y", y1)
+        SetFld(g, "MouseLoc_X", x2)
+        SetFld(g, "MouseLoc_Y", y2)
+        SetFld(g, "ZoomBoxShowing", True)
+        SetFld(g, "ZoomBoxCNT", CShort(5))
+        GetType(FENVOVO.Graphs).GetMethod("Graphs_MouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {g, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub ViewItemSelectsAndDrawsItsChart()
+        Dim g = Win()
+        g.MinAmps = 1 : g.MaxAmps = 5
+        g.MinCellVolts = 3 : g.MaxCellVolts = 4.2
+        g.ViewAmps.PerformClick()
+        Assert.True(g.ViewAmps.Checked)
+        Assert.False(g.ViewCellVolts.Checked)
+        ' The amps chart ran: its full Y range is the amps range, and its image is the form's.
+        Assert.Equal(5.0!, CSng(Fld(g, "MaxYFull")))
+        Assert.NotNull(Fld(g, "FormImage"))
+        g.ViewCellVolts.PerformClick()
+        Assert.False(g.ViewAmps.Checked)
+        Assert.Equal(4.2!, CSng(Fld(g, "MaxYFull")))
+    End Sub
+
+    <Fact>
+    Public Sub ZoomUndoStepsBackAndZoomFullResets()
+        Dim g = Win()
+        g.MinAmps = 1 : g.MaxAmps = 5
+        g.ViewAmps.PerformClick()
+        Drag(g, 100, 4, 200, 2)
+        Drag(g, 120, 3.5!, 150, 2.5!)
+        Assert.Equal(120.0!, CSng(Fld(g, "MinXOffset")))
+        g.ZoomUndo.PerformClick()
+        ' Back to the first box, as offsets from the full range (0 s, 1 A to 5 A).
+        Assert.Equal(100.0!, CSng(Fld(g, "MinXOffset")))
+        Assert.Equal(1.0!, CSng(Fld(g, "MinYOffset")))
+        Assert.Equal(-1.0!, CSng(Fld(g, "MaxYOffset")))
+        g.ZoomFull.PerformClick()
+        Assert.Equal(0.0!, CSng(Fld(g, "MinXOffset")))
+        Assert.Equal(0.0!, CSng(Fld(g, "MaxYOffset")))
+        Assert.Equal(CShort(-1), CShort(Fld(g, "ZoomLevel")))
+    End Sub
+End Class

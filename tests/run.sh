@@ -1,0 +1,15 @@
+#!/usr/bin/env bash
+# The test command: builds src/ and the tests, starts the stand-ins (the FTP server and the charger
+# on a serial pty at /dev/ttyUSB0), runs the tests under Xvfb with Mono, then stops the stand-ins.
+set -u
+cd "$(dirname "$0")/.."
+dotnet build tests/FENVOVO.Tests.vbproj -nologo -v q || exit 1
+bash stubs/ftp/run.sh /tmp/ftp-root || exit 1
+bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-root.pid)"; exit 1; }
+export FTP_ROOT=/tmp/ftp-root PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
+xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/FENVOVO.Tests.dll
+rc=$?
+kill "$(cat /tmp/ftp-root.pid)" 2>/dev/null
+bash stubs/charger/run.sh stop
+exit $rc
