@@ -20,7 +20,8 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Runs on every tick: refreshes the port list and OPEN label, reports results flagged by the
-    ''' download, and closes the form when CloseApplication is set.
+    ''' download, acts on the web requests, shows the last charger poll and starts the next one,
+    ''' and closes the form when CloseApplication is set.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim ThreadWorkObj As System.Threading.ThreadStart
@@ -105,6 +106,40 @@ Partial Public Class MainForm
         End If
         ScanPorts()
         Status.Text = "Firmware Update Utility"
+        ' Requests left by WebEdit, WebSubmit and SubmitError. Upload and download clear their ID
+        ' first; DeleteWebPreset clears its ID last, so the timer is off while it runs.
+        If DeleteIDNum <> 0 Then
+            Timer1.Enabled = False
+            DeleteWebPreset()
+            Timer1.Enabled = True
+        End If
+        If UploadGraphIDNum <> 0 Then UploadErrorGraph()
+        If DownloadGraphIDNum <> 0 Then DownloadErrorGraph()
+        ' One DoWork at a time. Its results are shown here, on the form's thread, once it has
+        ' finished, and the next one is started only while no other command has the port. The
+        ' frame is taken before ConvertData, which can show a message while this timer ticks on.
+        If Not DoWorkBusy Then
+            j = SlaveRecievedNum
+            SlaveRecievedNum = -1
+            If j >= 0 Then
+                ConvertData(j)
+            ElseIf NoDataCNT < 1000 Then
+                NoDataCNT += 1S
+            End If
+            If PopulateLoadedPresets Then PopulateLoadedPresets = False : LoadAllPresets(True, False)
+            If PopulateOptions Then PopulateOptions = False : UpdateOptions()
+            CheckPresetsChanged()
+            CheckOptionsChanged()
+            SlaveShowNum = SlaveTextToNum(CellsSlaveNumBox.Text)
+            UpdateMasterViewer(0)
+            UpdateSlaveViewer(SlaveShowNum)
+            UpdateTechnical(0)
+            UpdateButtons(0)
+            If Not (CommandBusy Or PresetBusy Or SendCode Or StartUpdateBusy) Then
+                DoWorkBusy = True
+                ThreadWork.Start()
+            End If
+        End If
         ' Checked last so the rest of the tick's work is done before the form closes.
         If CloseApplication = True Then
             Close()

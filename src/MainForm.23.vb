@@ -167,8 +167,8 @@ Partial Public Class MainForm
         NameL1KeyPressed = AdvancedProperties.Checked And ShowDeveloper
     End Sub
     ''' <summary>
-    ''' The handlers for T2 through T27 below repeat the T1 rule exactly, including the flag
-    ''' assignment that can clear NameL1KeyPressed.
+    ''' The handlers for T2 through T27 below (T27's also serves T28 to T50) repeat the T1 rule
+    ''' exactly, including the flag assignment that can clear NameL1KeyPressed.
     ''' </summary>
     Private Sub PresetT2NameL1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PresetT2NameL1.KeyPress
         If Len(RTrim(sender.Text)) >= 28 And Not e.KeyChar = vbBack And AdvancedProperties.Checked And ShowDeveloper Then
@@ -345,7 +345,9 @@ Partial Public Class MainForm
         End If
         NameL1KeyPressed = AdvancedProperties.Checked And ShowDeveloper
     End Sub
-    Private Sub PresetT27NameL1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PresetT27NameL1.KeyPress
+    Private Sub PresetT27NameL1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles PresetT27NameL1.KeyPress, _
+        PresetT28NameL1.KeyPress, PresetT29NameL1.KeyPress, PresetT30NameL1.KeyPress, PresetT31NameL1.KeyPress, PresetT32NameL1.KeyPress, PresetT33NameL1.KeyPress, PresetT34NameL1.KeyPress, PresetT35NameL1.KeyPress, PresetT36NameL1.KeyPress, PresetT37NameL1.KeyPress, PresetT38NameL1.KeyPress, PresetT39NameL1.KeyPress, _
+        PresetT40NameL1.KeyPress, PresetT41NameL1.KeyPress, PresetT42NameL1.KeyPress, PresetT43NameL1.KeyPress, PresetT44NameL1.KeyPress, PresetT45NameL1.KeyPress, PresetT46NameL1.KeyPress, PresetT47NameL1.KeyPress, PresetT48NameL1.KeyPress, PresetT49NameL1.KeyPress, PresetT50NameL1.KeyPress
         If Len(RTrim(sender.Text)) >= 28 And Not e.KeyChar = vbBack And AdvancedProperties.Checked And ShowDeveloper Then
             e.KeyChar = Chr(0)
             WriteStatus("28 Characters Max")

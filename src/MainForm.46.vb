@@ -50,10 +50,10 @@ Partial Public Class MainForm
             ' At offset &H2F, bit 15 is left out of the test.
             If x = (PStart(PNum) + &H2F) Then
                 z = PresetData(x, 0) Or PresetData(x, 1) Or PresetData(x, 2) Or PresetData(x, 3) Or PresetData(x, 4) Or PresetData(x, 5) Or PresetData(x, 6) Or PresetData(x, 7) Or PresetData(x, 8) Or PresetData(x, 9) Or PresetData(x, 10) Or PresetData(x, 11) Or PresetData(x, 12) Or PresetData(x, 13) Or PresetData(x, 14)
-                If z = 1 Then PresetEmpty = False
+                If z Then PresetEmpty = False
             Else
                 z = PresetData(x, 0) Or PresetData(x, 1) Or PresetData(x, 2) Or PresetData(x, 3) Or PresetData(x, 4) Or PresetData(x, 5) Or PresetData(x, 6) Or PresetData(x, 7) Or PresetData(x, 8) Or PresetData(x, 9) Or PresetData(x, 10) Or PresetData(x, 11) Or PresetData(x, 12) Or PresetData(x, 13) Or PresetData(x, 14) Or PresetData(x, 15)
-                If z = 1 Then PresetEmpty = False
+                If z Then PresetEmpty = False
             End If
         Next x
     End Function
@@ -70,7 +70,7 @@ Partial Public Class MainForm
         ' Only bit 15 of the word at offset &H10 holds the show flag.
         For A = 15 To 15
             C = PresetData(Y, A)
-            If C = 1 Then pow = pow + 2 ^ B
+            If C Then pow = pow + 2 ^ B
             B = B + 1
         Next A
 
@@ -103,7 +103,7 @@ Partial Public Class MainForm
         PresetShowVal = 0
         For A = 15 To 15
             C = PresetData(Y, A)
-            If C = 1 Then PresetShowVal = PresetShowVal + 2 ^ B
+            If C Then PresetShowVal = PresetShowVal + 2 ^ B
             B = B + 1
         Next A
     End Function
@@ -122,7 +122,7 @@ Partial Public Class MainForm
         ' to 31. Codes above 13 show as Unkn.
         For A = 6 To 10
             C = PresetData(Y, A)
-            If C = 1 Then pow = pow + 2 ^ B
+            If C Then pow = pow + 2 ^ B
             B = B + 1
         Next A
 
@@ -262,7 +262,7 @@ Partial Public Class MainForm
         ' Presets above 25 cannot be opened from the error list. The limit is 75 when Advanced
         ' Properties and developer mode are both on.
         DevMax = 25
-        If (AdvancedProperties.Checked = 1) And (ShowDeveloper = 1) Then
+        If AdvancedProperties.Checked And ShowDeveloper Then
             DevMax = 75
         End If
 
