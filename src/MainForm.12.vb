@@ -40,8 +40,8 @@ Partial Public Class MainForm
         DisableCompression.Checked = (GetSetting(RegTitle, "config", "Disable Compression", "False") = "True")
         CreateDesktopIcon()
 
-        CopyPreset = Preset.NONE
-        CutPreset = Preset.NONE
+        CopyPreset = 0
+        CutPreset = 0
         ShowStartPacksUpgrade = False
         StartPacksUpgraded = False
         UploadGraphIDNum = 0

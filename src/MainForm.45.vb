@@ -137,7 +137,7 @@ Partial Public Class MainForm
 
     End Function
     ''' <summary>
-    ''' Rewrites the checksum word of each of the 14 segments of PresetData, 256 words per segment.
+    ''' Rewrites the checksum word of each of the 15 segments of PresetData, 256 words per segment.
     ''' The sum covers the first 255 words of a segment and lands in its last word. For example,
     ''' segment 1 sums words 256..510 and stores the result in 511.
     ''' </summary>
@@ -148,7 +148,7 @@ Partial Public Class MainForm
         Dim sum As Integer
         Dim Start As Int16
         Dim Finish As Int16
-        For Segments = 0 To 13
+        For Segments = 0 To 14
             ' Each segment restarts from its own seed, so one segment's words never affect another
             ' segment's checksum.
             sum = 200
