@@ -130,11 +130,13 @@ Partial Public Class MainForm
             If PopulateOptions Then PopulateOptions = False : UpdateOptions()
             CheckPresetsChanged()
             CheckOptionsChanged()
-            SlaveShowNum = SlaveTextToNum(CellsSlaveNumBox.Text)
-            UpdateMasterViewer(0)
-            UpdateSlaveViewer(SlaveShowNum)
-            UpdateTechnical(0)
-            UpdateButtons(0)
+            If ValidData Then
+                SlaveShowNum = SlaveTextToNum(CellsSlaveNumBox.Text)
+                UpdateMasterViewer(0)
+                UpdateSlaveViewer(SlaveShowNum)
+                UpdateTechnical(0)
+                UpdateButtons(0)
+            End If
             If Not (CommandBusy Or PresetBusy Or SendCode Or StartUpdateBusy) Then
                 DoWorkBusy = True
                 ThreadWork.Start()
