@@ -3133,6 +3133,7 @@ Partial Class MainForm
         Me.WebFilter.Name = "WebFilter"
         Me.WebFilter.Size = New System.Drawing.Size(180, 23)
         Me.WebFilter.Items.AddRange(New Object() {"Select a Filter", "Only Show Factory Tested Presets", "Only Show Presets Not Factory Tested", "Only Show Presets for the PowerLab 8v2"})
+        Me.WebFilter.Text = "Select a Filter"
         '
         'DischargeProfileLabel
         '

@@ -63,10 +63,10 @@ Public Class WebTests
     Public Sub ErrorLogUploadedFromSubmitErrorDownloadsBack()
         Dim f = Win()
         f.DataSetLog.ErrorLog.Clear()
-        Dim row = f.DataSetLog.ErrorLog.NewErrorLogRow()
-        row.IDNum = 42
-        row.DateTime = Now
-        f.DataSetLog.ErrorLog.AddErrorLogRow(row)
+        Dim row = f.DataSetLog.ErrorLog.NewRow()
+        row("IDNum") = 42
+        row("DateTime") = Now
+        f.DataSetLog.ErrorLog.Rows.Add(row)
         f.DataSetLog.AcceptChanges()
 
         ' SubmitError's Upload of an edited report: the record as 000000042.xml, then Errors.xml.
@@ -88,16 +88,20 @@ Public Class WebTests
     Public Sub PCErrorLogOnServerDownloadsOnPCErrorLogTab()
         Dim f = Win()
         f.DataSetLog.PCErrorLog.Clear()
-        Dim row = f.DataSetLog.PCErrorLog.NewPCErrorLogRow()
-        row.IDNum = 7
-        f.DataSetLog.PCErrorLog.AddPCErrorLogRow(row)
-        Dim log = Path.GetTempFileName()
-        f.DataSetLog.PCErrorLog.WriteXml(log)
-        Assert.True(f.UploadWebFile(f.SubmitPCWin.PCErrorLogURL & "000000007.xml", log))
+        Dim row = f.DataSetLog.PCErrorLog.NewRow()
+        row("IDNum") = 7
+        f.DataSetLog.PCErrorLog.Rows.Add(row)
+        f.DataSetLog.AcceptChanges()
+
+        ' SubmitPCError's Upload puts the edited record on the server as 000000007.xml.
+        f.SubmitPCWin.IDNum = 7
+        f.SubmitPCWin.DescriptionBox.Text = "PC error seen in a test"
+        Run(f.SubmitPCWin, "UploadBut_Click", Nothing, EventArgs.Empty)
+        Assert.True(File.Exists(Path.Combine(Root, "applications/PowerLab_8v2_PCErrors/000000007.xml")))
 
         f.DataSetLog.Clear()
         Run(f, "DownloadPCErrorsBut_Click", Nothing, EventArgs.Empty)
-        Assert.True(f.DataSetLog.PCErrorLog.Rows.Contains(7))
+        Assert.Equal("PC error seen in a test", CStr(f.DataSetLog.PCErrorLog.Rows.Find(7)("Comments")))
     End Sub
 
     <Fact>

@@ -16,10 +16,11 @@ from pyftpdlib.handlers import FTPHandler
 from pyftpdlib.servers import FTPServer
 
 # The folders of EnglishPresetURL/EnglishGraphURL (WebSubmit.vb) and ErrorLogURL/ErrorGraphURL
-# (SubmitError.vb).
+# (SubmitError.vb), and PCErrorLogURL (SubmitPCError.vb).
 FOLDERS = [
     "applications/PowerLab_Presets_(English)/Graphs",
     "applications/PowerLab_8v2_Errors/Graphs",
+    "applications/PowerLab_8v2_PCErrors",
 ]
 
 # The user names and passwords in the code: WebSubmit.vb (WebUsername/WebPassword and the
