@@ -7,8 +7,8 @@ dotnet build tests/FENVOVO.Tests.vbproj -nologo -v q || exit 1
 bash stubs/ftp/run.sh /tmp/ftp-root || exit 1
 bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-root.pid)"; exit 1; }
 export FTP_ROOT=/tmp/ftp-root PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
-xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Debug/net48/FENVOVO.Tests.dll
+LD_PRELOAD="$PWD/stubs/charger/bin/ptyioctl.so" xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+    tests/bin/Debug/net48/FENVOVO.Tests.dll -parallel none
 rc=$?
 kill "$(cat /tmp/ftp-root.pid)" 2>/dev/null
 bash stubs/charger/run.sh stop

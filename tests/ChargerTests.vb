@@ -1,0 +1,65 @@
+Imports System.Reflection
+Imports FENVOVO
+
+' The firmware update and a status poll through MainForm's own serial code, against the charger
+' stand-in that tests/run.sh starts on /dev/ttyUSB0 (stubs/charger/run.sh); the test process runs
+' with LD_PRELOAD=stubs/charger/bin/ptyioctl.so so Mono's SerialPort can use that pty.
+Public Class ChargerTests
+
+    Private Const Port As String = "/dev/ttyUSB0"
+
+    Private Shared Function Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    End Function
+
+    Private Shared Function Field(ByVal f As MainForm, ByVal name As String) As Object
+        Return GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).GetValue(f)
+    End Function
+
+    <Fact>
+    Public Sub UpdateFirmwareSendsEveryPageAndTheChargerTakesTheNewVersion()
+        Dim f As New MainForm
+        Try
+            ' StartUpdate reads the .frw files from the working directory.
+            Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+            Run(f, "openport", Port)
+            f.UpdateVersion = If(f.FirmVersion = 413, 412S, 413S)
+            f.CommList.Items.Add(Port)
+            f.CommList.Text = Port
+            Run(f, "FirmwareUpdateNow")
+            Assert.True(MainForm.SendCode)
+            ' Form1_Load hands each TXTimer tick to OnTimedEvent, which sends one page.
+            Do While MainForm.SendCode
+                Run(f, "OnTimedEvent", Nothing, Nothing)
+            Loop
+            Assert.True(CInt(Field(f, "CodePages")) > 0)
+            Assert.Equal(CInt(Field(f, "CodePages")), CInt(Field(f, "SentCodePages")))
+            Assert.True(CBool(Field(f, "ShowDownloadComplete")))
+            Run(f, "openport", Port)
+            Assert.Equal(CInt(f.UpdateVersion), f.FirmVersion)
+        Finally
+            f.SerialPort1.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StatusPollTakesTheFrameAndConvertDataDecodesIt()
+        Dim f As New MainForm
+        Dim lastGood As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "Auto")
+        Try
+            Run(f, "openport", Port)
+            Dim polled As Integer = f.FirmVersion
+            Run(f, "DoWork")
+            Assert.Equal(0S, f.SlaveRecievedNum)
+            Run(f, "ConvertData", 0S)
+            Assert.Equal(polled, f.FirmVersion)
+            Assert.Equal(4S, CType(Field(f, "CH1CELLS"), Short())(0))
+        Finally
+            SaveSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", lastGood)
+            f.SerialPort1.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+End Class
