@@ -9,6 +9,6 @@ bash stubs/ftp/run.sh /tmp/ftp-root || exit 1
 bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-root.pid)"; exit 1; }
 export PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
 (cd src/bin/Debug/net48 && LD_PRELOAD="$OLDPWD/stubs/charger/bin/ptyioctl.so" \
-    xvfb-run -n "${XVFB_DISPLAY:-99}" -s "-screen 0 1280x1024x24" mono FENVOVO.exe "$@")
+    xvfb-run -n "${XVFB_DISPLAY:-99}" -s "-screen 0 1280x1024x24 -ac" mono FENVOVO.exe "$@")
 kill "$(cat /tmp/ftp-root.pid)" 2>/dev/null
 bash stubs/charger/run.sh stop

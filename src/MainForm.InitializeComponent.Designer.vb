@@ -5408,6 +5408,7 @@ Partial Class MainForm
         Me.ProductionReady2.Location = New System.Drawing.Point(460, 80)
         Me.ProductionReady2.Name = "ProductionReady2"
         Me.ProductionReady2.Size = New System.Drawing.Size(150, 20)
+        Me.ProductionReady2.Visible = False
         '
         'PresetT2NameL1
         '
@@ -5849,6 +5850,7 @@ Partial Class MainForm
         Me.Firmware19KBS.Size = New System.Drawing.Size(200, 20)
         Me.Firmware19KBS.Text = "Firmware19 KBS"
         Me.Firmware19KBS.UseVisualStyleBackColor = True
+        Me.Firmware19KBS.Visible = False
         '
         'FatboyWarning
         '
@@ -6839,7 +6841,7 @@ Partial Class MainForm
         '
         Me.Port1OPEN.Location = New System.Drawing.Point(195, 594)
         Me.Port1OPEN.Name = "Port1OPEN"
-        Me.Port1OPEN.Size = New System.Drawing.Size(60, 20)
+        Me.Port1OPEN.Size = New System.Drawing.Size(120, 20)
         '
         'Preset1Chem
         '
@@ -9357,6 +9359,7 @@ Partial Class MainForm
         Me.ProductionReady.Location = New System.Drawing.Point(460, 60)
         Me.ProductionReady.Name = "ProductionReady"
         Me.ProductionReady.Size = New System.Drawing.Size(150, 20)
+        Me.ProductionReady.Visible = False
         '
         'AdvancedProperties
         '
@@ -9760,7 +9763,7 @@ Partial Class MainForm
         '
         'USBDriverLink
         '
-        Me.USBDriverLink.Location = New System.Drawing.Point(260, 594)
+        Me.USBDriverLink.Location = New System.Drawing.Point(5, 615)
         Me.USBDriverLink.Name = "USBDriverLink"
         Me.USBDriverLink.Size = New System.Drawing.Size(150, 20)
         Me.USBDriverLink.Text = "Download USB driver"
