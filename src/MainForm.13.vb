@@ -400,6 +400,8 @@ Partial Public Class MainForm
         Catch ex As Exception
             WriteLog("Download failed. Exception:")
             WriteLog(ex.ToString)
+        Finally
+            StartUpdateBusy = False
         End Try
 
 
@@ -533,6 +535,8 @@ Partial Public Class MainForm
         Catch ex As Exception
             WriteLog("Download failed. Exception:")
             WriteLog(ex.ToString)
+        Finally
+            StartUpdateBusy = False
         End Try
 
 

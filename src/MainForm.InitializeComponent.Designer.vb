@@ -2898,6 +2898,7 @@ Partial Class MainForm
         '
         Me.PresetT21ShowList.Location = New System.Drawing.Point(172, 2585)
         Me.PresetT21ShowList.Name = "PresetT21ShowList"
+        Me.PresetT21ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT21ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT21NameL1
@@ -2936,6 +2937,7 @@ Partial Class MainForm
         '
         Me.PresetT33ShowList.Location = New System.Drawing.Point(172, 3245)
         Me.PresetT33ShowList.Name = "PresetT33ShowList"
+        Me.PresetT33ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT33ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT33NameL1
@@ -2974,6 +2976,7 @@ Partial Class MainForm
         '
         Me.PresetT32ShowList.Location = New System.Drawing.Point(172, 3190)
         Me.PresetT32ShowList.Name = "PresetT32ShowList"
+        Me.PresetT32ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT32ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT32NameL1
@@ -3012,6 +3015,7 @@ Partial Class MainForm
         '
         Me.PresetT31ShowList.Location = New System.Drawing.Point(172, 3135)
         Me.PresetT31ShowList.Name = "PresetT31ShowList"
+        Me.PresetT31ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT31ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT31NameL1
@@ -3420,12 +3424,14 @@ Partial Class MainForm
         '
         Me.PresetT30ShowList.Location = New System.Drawing.Point(172, 3080)
         Me.PresetT30ShowList.Name = "PresetT30ShowList"
+        Me.PresetT30ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT30ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT29ShowList
         '
         Me.PresetT29ShowList.Location = New System.Drawing.Point(172, 3025)
         Me.PresetT29ShowList.Name = "PresetT29ShowList"
+        Me.PresetT29ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT29ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT30NameL1
@@ -3490,6 +3496,7 @@ Partial Class MainForm
         '
         Me.PresetT28ShowList.Location = New System.Drawing.Point(172, 2970)
         Me.PresetT28ShowList.Name = "PresetT28ShowList"
+        Me.PresetT28ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT28ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT28NameL1
@@ -3528,6 +3535,7 @@ Partial Class MainForm
         '
         Me.PresetT27ShowList.Location = New System.Drawing.Point(172, 2915)
         Me.PresetT27ShowList.Name = "PresetT27ShowList"
+        Me.PresetT27ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT27ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT27NameL1
@@ -3566,6 +3574,7 @@ Partial Class MainForm
         '
         Me.PresetT26ShowList.Location = New System.Drawing.Point(172, 2860)
         Me.PresetT26ShowList.Name = "PresetT26ShowList"
+        Me.PresetT26ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT26ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT26NameL1
@@ -3684,9 +3693,9 @@ Partial Class MainForm
         Me.SupplySPanel.Controls.Add(Me.AhOutSOUT)
         Me.SupplySPanel.Controls.Add(Me.AhInSLabel)
         Me.SupplySPanel.Controls.Add(Me.AhInSOUT)
-        Me.SupplySPanel.Location = New System.Drawing.Point(390, 5)
+        Me.SupplySPanel.Location = New System.Drawing.Point(390, 240)
         Me.SupplySPanel.Name = "SupplySPanel"
-        Me.SupplySPanel.Size = New System.Drawing.Size(380, 440)
+        Me.SupplySPanel.Size = New System.Drawing.Size(380, 205)
         Me.SupplySPanel.AutoScroll = True
         Me.SupplySPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
@@ -3752,9 +3761,9 @@ Partial Class MainForm
         Me.SupplyMPanel.Controls.Add(Me.AhOutMOUT)
         Me.SupplyMPanel.Controls.Add(Me.AhInMLabel)
         Me.SupplyMPanel.Controls.Add(Me.AhInMOUT)
-        Me.SupplyMPanel.Location = New System.Drawing.Point(5, 5)
+        Me.SupplyMPanel.Location = New System.Drawing.Point(5, 240)
         Me.SupplyMPanel.Name = "SupplyMPanel"
-        Me.SupplyMPanel.Size = New System.Drawing.Size(380, 440)
+        Me.SupplyMPanel.Size = New System.Drawing.Size(380, 205)
         Me.SupplyMPanel.AutoScroll = True
         Me.SupplyMPanel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         '
@@ -4147,12 +4156,14 @@ Partial Class MainForm
         '
         Me.PresetT25ShowList.Location = New System.Drawing.Point(172, 2805)
         Me.PresetT25ShowList.Name = "PresetT25ShowList"
+        Me.PresetT25ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT25ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT24ShowList
         '
         Me.PresetT24ShowList.Location = New System.Drawing.Point(172, 2750)
         Me.PresetT24ShowList.Name = "PresetT24ShowList"
+        Me.PresetT24ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT24ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT25NameL1
@@ -4217,6 +4228,7 @@ Partial Class MainForm
         '
         Me.PresetT23ShowList.Location = New System.Drawing.Point(172, 2695)
         Me.PresetT23ShowList.Name = "PresetT23ShowList"
+        Me.PresetT23ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT23ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT23NameL1
@@ -4255,6 +4267,7 @@ Partial Class MainForm
         '
         Me.PresetT22ShowList.Location = New System.Drawing.Point(172, 2640)
         Me.PresetT22ShowList.Name = "PresetT22ShowList"
+        Me.PresetT22ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT22ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT22NameL1
@@ -4299,12 +4312,14 @@ Partial Class MainForm
         '
         Me.PresetT50ShowList.Location = New System.Drawing.Point(172, 4180)
         Me.PresetT50ShowList.Name = "PresetT50ShowList"
+        Me.PresetT50ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT50ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT49ShowList
         '
         Me.PresetT49ShowList.Location = New System.Drawing.Point(172, 4125)
         Me.PresetT49ShowList.Name = "PresetT49ShowList"
+        Me.PresetT49ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT49ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT50NameL1
@@ -4369,6 +4384,7 @@ Partial Class MainForm
         '
         Me.PresetT48ShowList.Location = New System.Drawing.Point(172, 4070)
         Me.PresetT48ShowList.Name = "PresetT48ShowList"
+        Me.PresetT48ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT48ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT48NameL1
@@ -4407,6 +4423,7 @@ Partial Class MainForm
         '
         Me.PresetT47ShowList.Location = New System.Drawing.Point(172, 4015)
         Me.PresetT47ShowList.Name = "PresetT47ShowList"
+        Me.PresetT47ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT47ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT47NameL1
@@ -4445,6 +4462,7 @@ Partial Class MainForm
         '
         Me.PresetT46ShowList.Location = New System.Drawing.Point(172, 3960)
         Me.PresetT46ShowList.Name = "PresetT46ShowList"
+        Me.PresetT46ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT46ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT46NameL1
@@ -4489,12 +4507,14 @@ Partial Class MainForm
         '
         Me.PresetT45ShowList.Location = New System.Drawing.Point(172, 3905)
         Me.PresetT45ShowList.Name = "PresetT45ShowList"
+        Me.PresetT45ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT45ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT44ShowList
         '
         Me.PresetT44ShowList.Location = New System.Drawing.Point(172, 3850)
         Me.PresetT44ShowList.Name = "PresetT44ShowList"
+        Me.PresetT44ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT44ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT45NameL1
@@ -4559,6 +4579,7 @@ Partial Class MainForm
         '
         Me.PresetT43ShowList.Location = New System.Drawing.Point(172, 3795)
         Me.PresetT43ShowList.Name = "PresetT43ShowList"
+        Me.PresetT43ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT43ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT43NameL1
@@ -4597,6 +4618,7 @@ Partial Class MainForm
         '
         Me.PresetT42ShowList.Location = New System.Drawing.Point(172, 3740)
         Me.PresetT42ShowList.Name = "PresetT42ShowList"
+        Me.PresetT42ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT42ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT42NameL1
@@ -4635,6 +4657,7 @@ Partial Class MainForm
         '
         Me.PresetT41ShowList.Location = New System.Drawing.Point(172, 3685)
         Me.PresetT41ShowList.Name = "PresetT41ShowList"
+        Me.PresetT41ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT41ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT41NameL1
@@ -4679,12 +4702,14 @@ Partial Class MainForm
         '
         Me.PresetT40ShowList.Location = New System.Drawing.Point(172, 3630)
         Me.PresetT40ShowList.Name = "PresetT40ShowList"
+        Me.PresetT40ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT40ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT39ShowList
         '
         Me.PresetT39ShowList.Location = New System.Drawing.Point(172, 3575)
         Me.PresetT39ShowList.Name = "PresetT39ShowList"
+        Me.PresetT39ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT39ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'BPPWM8
@@ -5247,6 +5272,8 @@ Partial Class MainForm
         '
         'GraphBindingSource
         '
+        Me.GraphBindingSource.DataMember = "Data"
+        Me.GraphBindingSource.DataSource = Me.DataSetChg
         '
         'ReadingNow
         '
@@ -5681,42 +5708,49 @@ Partial Class MainForm
         '
         Me.Preset1ShowList.Location = New System.Drawing.Point(172, 0)
         Me.Preset1ShowList.Name = "Preset1ShowList"
+        Me.Preset1ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset1ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT4ShowList
         '
         Me.PresetT4ShowList.Location = New System.Drawing.Point(172, 1650)
         Me.PresetT4ShowList.Name = "PresetT4ShowList"
+        Me.PresetT4ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT4ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT3ShowList
         '
         Me.PresetT3ShowList.Location = New System.Drawing.Point(172, 1595)
         Me.PresetT3ShowList.Name = "PresetT3ShowList"
+        Me.PresetT3ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT3ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT2ShowList
         '
         Me.PresetT2ShowList.Location = New System.Drawing.Point(172, 1540)
         Me.PresetT2ShowList.Name = "PresetT2ShowList"
+        Me.PresetT2ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT2ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT1ShowList
         '
         Me.PresetT1ShowList.Location = New System.Drawing.Point(172, 1485)
         Me.PresetT1ShowList.Name = "PresetT1ShowList"
+        Me.PresetT1ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT1ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset25ShowList
         '
         Me.Preset25ShowList.Location = New System.Drawing.Point(172, 1320)
         Me.Preset25ShowList.Name = "Preset25ShowList"
+        Me.Preset25ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset25ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset24ShowList
         '
         Me.Preset24ShowList.Location = New System.Drawing.Point(172, 1265)
         Me.Preset24ShowList.Name = "Preset24ShowList"
+        Me.Preset24ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset24ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'DataBindingSource
@@ -5870,132 +5904,154 @@ Partial Class MainForm
         '
         Me.Preset23ShowList.Location = New System.Drawing.Point(172, 1210)
         Me.Preset23ShowList.Name = "Preset23ShowList"
+        Me.Preset23ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset23ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset22ShowList
         '
         Me.Preset22ShowList.Location = New System.Drawing.Point(172, 1155)
         Me.Preset22ShowList.Name = "Preset22ShowList"
+        Me.Preset22ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset22ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset21ShowList
         '
         Me.Preset21ShowList.Location = New System.Drawing.Point(172, 1100)
         Me.Preset21ShowList.Name = "Preset21ShowList"
+        Me.Preset21ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset21ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset20ShowList
         '
         Me.Preset20ShowList.Location = New System.Drawing.Point(172, 1045)
         Me.Preset20ShowList.Name = "Preset20ShowList"
+        Me.Preset20ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset20ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset19ShowList
         '
         Me.Preset19ShowList.Location = New System.Drawing.Point(172, 990)
         Me.Preset19ShowList.Name = "Preset19ShowList"
+        Me.Preset19ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset19ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset18ShowList
         '
         Me.Preset18ShowList.Location = New System.Drawing.Point(172, 935)
         Me.Preset18ShowList.Name = "Preset18ShowList"
+        Me.Preset18ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset18ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset17ShowList
         '
         Me.Preset17ShowList.Location = New System.Drawing.Point(172, 880)
         Me.Preset17ShowList.Name = "Preset17ShowList"
+        Me.Preset17ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset17ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset16ShowList
         '
         Me.Preset16ShowList.Location = New System.Drawing.Point(172, 825)
         Me.Preset16ShowList.Name = "Preset16ShowList"
+        Me.Preset16ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset16ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset15ShowList
         '
         Me.Preset15ShowList.Location = New System.Drawing.Point(172, 770)
         Me.Preset15ShowList.Name = "Preset15ShowList"
+        Me.Preset15ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset15ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset14ShowList
         '
         Me.Preset14ShowList.Location = New System.Drawing.Point(172, 715)
         Me.Preset14ShowList.Name = "Preset14ShowList"
+        Me.Preset14ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset14ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset13ShowList
         '
         Me.Preset13ShowList.Location = New System.Drawing.Point(172, 660)
         Me.Preset13ShowList.Name = "Preset13ShowList"
+        Me.Preset13ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset13ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset12ShowList
         '
         Me.Preset12ShowList.Location = New System.Drawing.Point(172, 605)
         Me.Preset12ShowList.Name = "Preset12ShowList"
+        Me.Preset12ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset12ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset11ShowList
         '
         Me.Preset11ShowList.Location = New System.Drawing.Point(172, 550)
         Me.Preset11ShowList.Name = "Preset11ShowList"
+        Me.Preset11ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset11ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset10ShowList
         '
         Me.Preset10ShowList.Location = New System.Drawing.Point(172, 495)
         Me.Preset10ShowList.Name = "Preset10ShowList"
+        Me.Preset10ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset10ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset9ShowList
         '
         Me.Preset9ShowList.Location = New System.Drawing.Point(172, 440)
         Me.Preset9ShowList.Name = "Preset9ShowList"
+        Me.Preset9ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset9ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset8ShowList
         '
         Me.Preset8ShowList.Location = New System.Drawing.Point(172, 385)
         Me.Preset8ShowList.Name = "Preset8ShowList"
+        Me.Preset8ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset8ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset7ShowList
         '
         Me.Preset7ShowList.Location = New System.Drawing.Point(172, 330)
         Me.Preset7ShowList.Name = "Preset7ShowList"
+        Me.Preset7ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset7ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset6ShowList
         '
         Me.Preset6ShowList.Location = New System.Drawing.Point(172, 275)
         Me.Preset6ShowList.Name = "Preset6ShowList"
+        Me.Preset6ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset6ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset5ShowList
         '
         Me.Preset5ShowList.Location = New System.Drawing.Point(172, 220)
         Me.Preset5ShowList.Name = "Preset5ShowList"
+        Me.Preset5ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset5ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset4ShowList
         '
         Me.Preset4ShowList.Location = New System.Drawing.Point(172, 165)
         Me.Preset4ShowList.Name = "Preset4ShowList"
+        Me.Preset4ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset4ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset3ShowList
         '
         Me.Preset3ShowList.Location = New System.Drawing.Point(172, 110)
         Me.Preset3ShowList.Name = "Preset3ShowList"
+        Me.Preset3ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset3ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset2ShowList
         '
         Me.Preset2ShowList.Location = New System.Drawing.Point(172, 55)
         Me.Preset2ShowList.Name = "Preset2ShowList"
+        Me.Preset2ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.Preset2ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetTabs
@@ -6853,6 +6909,7 @@ Partial Class MainForm
         '
         Me.PresetT5ShowList.Location = New System.Drawing.Point(172, 1705)
         Me.PresetT5ShowList.Name = "PresetT5ShowList"
+        Me.PresetT5ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT5ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'Preset8Chem
@@ -7386,24 +7443,28 @@ Partial Class MainForm
         '
         Me.PresetT20ShowList.Location = New System.Drawing.Point(172, 2530)
         Me.PresetT20ShowList.Name = "PresetT20ShowList"
+        Me.PresetT20ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT20ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT19ShowList
         '
         Me.PresetT19ShowList.Location = New System.Drawing.Point(172, 2475)
         Me.PresetT19ShowList.Name = "PresetT19ShowList"
+        Me.PresetT19ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT19ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT18ShowList
         '
         Me.PresetT18ShowList.Location = New System.Drawing.Point(172, 2420)
         Me.PresetT18ShowList.Name = "PresetT18ShowList"
+        Me.PresetT18ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT18ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT17ShowList
         '
         Me.PresetT17ShowList.Location = New System.Drawing.Point(172, 2365)
         Me.PresetT17ShowList.Name = "PresetT17ShowList"
+        Me.PresetT17ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT17ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT20NameL1
@@ -7465,6 +7526,7 @@ Partial Class MainForm
         '
         Me.PresetT16ShowList.Location = New System.Drawing.Point(172, 2310)
         Me.PresetT16ShowList.Name = "PresetT16ShowList"
+        Me.PresetT16ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT16ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT16NameL1
@@ -7505,24 +7567,28 @@ Partial Class MainForm
         '
         Me.PresetT15ShowList.Location = New System.Drawing.Point(172, 2255)
         Me.PresetT15ShowList.Name = "PresetT15ShowList"
+        Me.PresetT15ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT15ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT14ShowList
         '
         Me.PresetT14ShowList.Location = New System.Drawing.Point(172, 2200)
         Me.PresetT14ShowList.Name = "PresetT14ShowList"
+        Me.PresetT14ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT14ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT13ShowList
         '
         Me.PresetT13ShowList.Location = New System.Drawing.Point(172, 2145)
         Me.PresetT13ShowList.Name = "PresetT13ShowList"
+        Me.PresetT13ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT13ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT12ShowList
         '
         Me.PresetT12ShowList.Location = New System.Drawing.Point(172, 2090)
         Me.PresetT12ShowList.Name = "PresetT12ShowList"
+        Me.PresetT12ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT12ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT15NameL1
@@ -7584,6 +7650,7 @@ Partial Class MainForm
         '
         Me.PresetT11ShowList.Location = New System.Drawing.Point(172, 2035)
         Me.PresetT11ShowList.Name = "PresetT11ShowList"
+        Me.PresetT11ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT11ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT11NameL1
@@ -7858,24 +7925,28 @@ Partial Class MainForm
         '
         Me.PresetT10ShowList.Location = New System.Drawing.Point(172, 1980)
         Me.PresetT10ShowList.Name = "PresetT10ShowList"
+        Me.PresetT10ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT10ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT9ShowList
         '
         Me.PresetT9ShowList.Location = New System.Drawing.Point(172, 1925)
         Me.PresetT9ShowList.Name = "PresetT9ShowList"
+        Me.PresetT9ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT9ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT8ShowList
         '
         Me.PresetT8ShowList.Location = New System.Drawing.Point(172, 1870)
         Me.PresetT8ShowList.Name = "PresetT8ShowList"
+        Me.PresetT8ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT8ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT7ShowList
         '
         Me.PresetT7ShowList.Location = New System.Drawing.Point(172, 1815)
         Me.PresetT7ShowList.Name = "PresetT7ShowList"
+        Me.PresetT7ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT7ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT10NameL1
@@ -7937,6 +8008,7 @@ Partial Class MainForm
         '
         Me.PresetT6ShowList.Location = New System.Drawing.Point(172, 1760)
         Me.PresetT6ShowList.Name = "PresetT6ShowList"
+        Me.PresetT6ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT6ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT6NameL1
@@ -8787,6 +8859,7 @@ Partial Class MainForm
         '
         Me.PresetT38ShowList.Location = New System.Drawing.Point(172, 3520)
         Me.PresetT38ShowList.Name = "PresetT38ShowList"
+        Me.PresetT38ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT38ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT38NameL1
@@ -8825,6 +8898,7 @@ Partial Class MainForm
         '
         Me.PresetT37ShowList.Location = New System.Drawing.Point(172, 3465)
         Me.PresetT37ShowList.Name = "PresetT37ShowList"
+        Me.PresetT37ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT37ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT37NameL1
@@ -8863,6 +8937,7 @@ Partial Class MainForm
         '
         Me.PresetT36ShowList.Location = New System.Drawing.Point(172, 3410)
         Me.PresetT36ShowList.Name = "PresetT36ShowList"
+        Me.PresetT36ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT36ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT36NameL1
@@ -8907,12 +8982,14 @@ Partial Class MainForm
         '
         Me.PresetT35ShowList.Location = New System.Drawing.Point(172, 3355)
         Me.PresetT35ShowList.Name = "PresetT35ShowList"
+        Me.PresetT35ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT35ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'PresetT34ShowList
         '
         Me.PresetT34ShowList.Location = New System.Drawing.Point(172, 3300)
         Me.PresetT34ShowList.Name = "PresetT34ShowList"
+        Me.PresetT34ShowList.Items.AddRange(New Object() {"Show", "Hide", "Clear"})
         Me.PresetT34ShowList.Size = New System.Drawing.Size(60, 21)
         '
         'CellsBut
@@ -11605,13 +11682,13 @@ Partial Class MainForm
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(784, 640)
+        Me.Controls.Add(Me.LogBox)
         Me.Controls.Add(Me.ChargerTabs)
         Me.Controls.Add(Me.GraphChangedOUT)
         Me.Controls.Add(Me.OEMPasswordOUT)
         Me.Controls.Add(Me.PresetsChangedOUT)
         Me.Controls.Add(Me.ReadingNow)
         Me.Controls.Add(Me.Port1OPEN)
-        Me.Controls.Add(Me.LogBox)
         Me.Controls.Add(Me.CommLabel)
         Me.Controls.Add(Me.Status)
         Me.Controls.Add(Me.CommList)

@@ -35,6 +35,8 @@ Public Class ChargerTests
             Assert.True(CInt(Field(f, "CodePages")) > 0)
             Assert.Equal(CInt(Field(f, "CodePages")), CInt(Field(f, "SentCodePages")))
             Assert.True(CBool(Field(f, "ShowDownloadComplete")))
+            ' StartUpdate no longer holds the port, so Timer1_Tick's poller runs again.
+            Assert.False(f.StartUpdateBusy)
             Run(f, "openport", Port)
             Assert.Equal(CInt(f.UpdateVersion), f.FirmVersion)
         Finally
