@@ -277,6 +277,11 @@ Partial Public Class MainForm
         Return (valid)
     End Function
     Sub WriteLogBox(ByVal Tstr As String)
+        ' DoWork logs from its own thread; the box is written on the form's thread.
+        If LogBox.InvokeRequired Then
+            LogBox.BeginInvoke(New Action(Of String)(AddressOf WriteLogBox), Tstr)
+            Exit Sub
+        End If
         Try
             ' Messages are dropped while LogBox is hidden, and any UI exception is swallowed.
             If LogBox.Visible Then
