@@ -446,7 +446,7 @@ Partial Public Class MainForm
         End If
 
         'get the serial number from the first column
-        SerialNumber = CType(DataGridErrors.CurrentRow.Cells("IDNumDataGridViewTextBoxColumn").Value, Int64)
+        SerialNumber = CType(DataGridErrors.Rows(e.RowIndex).Cells("IDNumDataGridViewTextBoxColumn").Value, Int64)
         ' Comparing with Nothing tests for 0, so ID 0 is treated as no selection.
         If SerialNumber = Nothing Then
             ErrorFound = True
@@ -500,6 +500,8 @@ Partial Public Class MainForm
             Exit Sub
         End If
         If Not ErrorFound Then
+            ' ShowWebPreset reads CurrentRow, which Mono moves only after CellClick.
+            DataGridWeb.CurrentCell = DataGridWeb.Rows(e.RowIndex).Cells(e.ColumnIndex)
             ShowWebPreset()
         End If
     End Sub
@@ -641,7 +643,7 @@ Partial Public Class MainForm
         End If
 
         'get the serial number from the first column
-        SerialNumber = CType(DataGridPCErrors.CurrentRow.Cells("IDNumDataGridViewTextBoxColumn1").Value, Int64)
+        SerialNumber = CType(DataGridPCErrors.Rows(e.RowIndex).Cells("IDNumDataGridViewTextBoxColumn1").Value, Int64)
         ' As in the charger grid, ID 0 is treated as no selection.
         If SerialNumber = Nothing Then
             ErrorFound = True

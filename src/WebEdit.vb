@@ -123,6 +123,11 @@ Public Class WebEdit
         End If
     End Sub 'SaveBut_Click
 
+    ' An edit of either box allows Save; ShowWebPreset fills them before it disables Save.
+    Private Sub EditBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestedByBox.TextChanged, DescriptionBox.TextChanged
+        SaveBut.Enabled = True
+    End Sub
+
     Private Sub DeleteBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteBut.Click
         Dim Allow1 As Boolean = True
         ' Each "Allow1 = (...)" test is true exactly when the condition in brackets is true. The
