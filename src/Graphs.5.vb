@@ -450,7 +450,7 @@ Partial Public Class Graphs
 
             ' The first 8 characters of the time of day are hh:mm:ss.
             StartTime = Mid(InfoRow.StartDateTime.TimeOfDay.ToString, 1, 8)
-            StartDate = RemoveMidnight(InfoRow.StartDateTime.Date.ToString)
+            StartDate = InfoRow.StartDateTime.ToShortDateString
             PresetLCD = InfoRow.PresetLCD
             Version = InfoRow.Firmware
             Charger = InfoRow.Charger

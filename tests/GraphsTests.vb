@@ -60,4 +60,30 @@ Public Class GraphsTests
         Assert.Equal(0.0!, CSng(Fld(g, "MaxYOffset")))
         Assert.Equal(CShort(-1), CShort(Fld(g, "ZoomLevel")))
     End Sub
+
+    ' A row whose every field is empty or zero, as the typed tables allow no nulls.
+    Private Shared Function NewRow(ByVal t As DataTable) As DataRow
+        Dim r As DataRow = t.NewRow()
+        For Each c As DataColumn In t.Columns
+            r(c) = If(c.DataType Is GetType(Date), CObj(Date.Today), If(c.DataType Is GetType(String), CObj(""), If(c.DataType.IsArray, CObj(New Byte() {}), Convert.ChangeType(0, c.DataType))))
+        Next
+        Return r
+    End Function
+
+    ' The charts read the loaded graph through MainForm.GraphBindingSource: three rows of module 0
+    ' at a 5 s interval make a 15 s time axis.
+    <Fact>
+    Public Sub ChartReadsTheLoadedRows()
+        Dim f = FENVOVO.My.MyProject.Forms.MainForm
+        Try
+            Dim i As DataRow = NewRow(f.DataSetChg.Info) : i("DataInterval") = 5S : f.DataSetChg.Info.Rows.Add(i)
+            For n As Integer = 1 To 3
+                f.DataSetChg.Data.Rows.Add(NewRow(f.DataSetChg.Data))
+            Next
+            f.GraphsWin.ViewCellVolts.PerformClick()
+            Assert.Equal(15.0!, CSng(Fld(f.GraphsWin, "MaxXFull")))
+        Finally
+            f.DataSetChg.Clear()
+        End Try
+    End Sub
 End Class
