@@ -5,6 +5,8 @@
 set -u
 cd "$(dirname "$0")"
 dotnet build src/FENVOVO.vbproj -nologo -v q || exit 1
+# A new server folder starts from the seed: one web preset, one error log and one PC error log.
+[ -d /tmp/ftp-root ] || cp -r stubs/ftp/seed /tmp/ftp-root
 bash stubs/ftp/run.sh /tmp/ftp-root || exit 1
 bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-root.pid)"; exit 1; }
 export PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
