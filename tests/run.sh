@@ -1,15 +1,18 @@
 #!/usr/bin/env bash
 # The test command: builds src/ and the tests, starts the stand-ins (the FTP server and the charger
-# on a serial pty at /dev/ttyUSB0), runs the tests under Xvfb with Mono, then stops the stand-ins.
+# on a serial pty at /dev/ttyUSB0), runs the tests under Xvfb with Mono (with their own HOME, so
+# the program's settings start empty), then stops the stand-ins.
 set -u
 cd "$(dirname "$0")/.."
 dotnet build tests/FENVOVO.Tests.vbproj -nologo -v q || exit 1
-bash stubs/ftp/run.sh /tmp/ftp-root || exit 1
-bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-root.pid)"; exit 1; }
-export FTP_ROOT=/tmp/ftp-root PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
-LD_PRELOAD="$PWD/stubs/charger/bin/ptyioctl.so" xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
+rm -rf /tmp/ftp-test
+bash stubs/ftp/run.sh /tmp/ftp-test || exit 1
+bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-test.pid)"; exit 1; }
+export FTP_ROOT=/tmp/ftp-test PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
+rm -rf /tmp/fenvovo-test-home
+HOME=/tmp/fenvovo-test-home LD_PRELOAD="$PWD/stubs/charger/bin/ptyioctl.so" xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     tests/bin/Debug/net48/FENVOVO.Tests.dll -parallel none
 rc=$?
-kill "$(cat /tmp/ftp-root.pid)" 2>/dev/null
+kill "$(cat /tmp/ftp-test.pid)" 2>/dev/null
 bash stubs/charger/run.sh stop
 exit $rc
