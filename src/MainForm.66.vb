@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
@@ -159,7 +157,7 @@ Partial Public Class MainForm
         PresetT45NameL1.TextChanged, PresetT46NameL1.TextChanged, PresetT47NameL1.TextChanged, PresetT48NameL1.TextChanged, PresetT49NameL1.TextChanged
         Dim PresetName As String
         Dim N As String = Mid(sender.Name, 7, Len(sender.Name) - 12)
-        Dim BreakLabel As Label = Me.GetType.GetProperty("Preset" & N & "Break", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Me, Nothing)
+        Dim BreakLabel As Label = Me.Controls.Find("Preset" & N & "Break", True)(0)
         ScrollBreak(sender.Text, BreakLabel.ForeColor)
         If NameL1KeyPressed Then
             PresetName = sender.Text
