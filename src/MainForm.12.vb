@@ -441,7 +441,13 @@ Partial Public Class MainForm
     End Sub
 #End Region 'TX Timer
 
+    ''' <summary>
+    ''' The reply length WaitRXData waits for; Mono's SerialPort has no ReceivedBytesThreshold.
+    ''' </summary>
+    Private RXThresholdBytes As Integer = 1
+
     Private Sub RXThresholdNum(ByVal NumBytes As Integer)
+        RXThresholdBytes = NumBytes
         Try
             SerialPort1.ReadExisting()
             Thread.Sleep(100)
@@ -452,7 +458,7 @@ Partial Public Class MainForm
         EndRXWait = False
     End Sub
     Private Sub RXThreshold(ByVal Txt As String)
-
+        RXThresholdBytes = Len(Txt)
         Try
             SerialPort1.ReadExisting()
             Thread.Sleep(100)
@@ -466,10 +472,10 @@ Partial Public Class MainForm
     Private Sub WaitRXData(ByVal Pad50mS As Short)
         Try
             Dim x As Short
-            Dim y As Short = Pad50mS + (20 * SerialPort1.ReceivedBytesThreshold * 10 / SerialPort1.BaudRate) 'pad by 50mS+time to send at this particular baud rate
+            Dim y As Short = Pad50mS + (20 * RXThresholdBytes * 10 / SerialPort1.BaudRate) 'pad by 50mS+time to send at this particular baud rate
             For x = 1 To y
                 Thread.Sleep(50)
-                If (EndRXWait Or (SerialPort1.BytesToRead >= SerialPort1.ReceivedBytesThreshold)) Then
+                If (EndRXWait Or (SerialPort1.BytesToRead >= RXThresholdBytes)) Then
                     Exit For
                 End If
             Next x

@@ -64,4 +64,25 @@ Public Class ChargerTests
         End Try
     End Sub
 
+    ' Help > Submit queues a memory dump (MainForm.63.vb) that the next DoWork takes; the charger
+    ' then reports its logged error in the status frame.
+    <Fact>
+    Public Sub QueuedMemoryDumpIsTakenAndTheLoggedErrorReported()
+        Dim f As New MainForm
+        f.Timer1.Enabled = False ' the test calls DoWork itself
+        Try
+            Run(f, "openport", Port)
+            Dim DumpNext() As Boolean = Field(f, "MemoryDumpNext")
+            DumpNext(0) = True
+            Run(f, "DoWork")
+            Assert.False(DumpNext(0))
+            Run(f, "DoWork")
+            Run(f, "ConvertData", 0S)
+            Assert.Equal(1S, CShort(Field(f, "ErrorsLoggedCNT")))
+        Finally
+            f.SerialPort1.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
 End Class
