@@ -123,6 +123,7 @@ Partial Public Class MainForm
             SlaveRecievedNum = -1
             If j >= 0 Then
                 ConvertData(j)
+                If j = 0 Then RecordData()
             ElseIf NoDataCNT < 1000 Then
                 NoDataCNT += 1S
             End If
@@ -137,6 +138,9 @@ Partial Public Class MainForm
                 UpdateTechnical(0)
                 UpdateButtons(0)
             End If
+            If FuelWizardWin.Visible Then FuelWizardWin.UpdateStatus()
+            ' The wizard's Generate Fuel run (Command 3) has ended once the charger reports it complete.
+            If FuelWizardWin.Command = 3 And CDComplete(0) Then GenerateFuelTable()
             If Not (CommandBusy Or PresetBusy Or SendCode Or StartUpdateBusy) Then
                 DoWorkBusy = True
                 ThreadWork.Start()

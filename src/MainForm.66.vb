@@ -157,11 +157,119 @@ Partial Public Class MainForm
         PresetT45NameL1.TextChanged, PresetT46NameL1.TextChanged, PresetT47NameL1.TextChanged, PresetT48NameL1.TextChanged, PresetT49NameL1.TextChanged
         Dim PresetName As String
         Dim N As String = Mid(sender.Name, 7, Len(sender.Name) - 12)
-        Dim BreakLabel As Label = Me.Controls.Find("Preset" & N & "Break", True)(0)
+        Dim BreakLabel As Label = PresetsPanel.Controls("Preset" & N & "Break")
         ScrollBreak(sender.Text, BreakLabel.ForeColor)
         If NameL1KeyPressed Then
             PresetName = sender.Text
             If Mid(N, 1, 1) = "T" Then SavePresetNameL1(25 + Val(Mid(N, 2)), PresetName) Else SavePresetNameL1(Val(N), PresetName)
         End If
+    End Sub
+
+    ''' <summary>True from a run's Info row until the run completes or the charger stops logging.</summary>
+    Private Recording As Boolean
+
+    ''' <summary>
+    ''' Records the master's decoded frame while it is logging (the modes in which FileClose refuses
+    ''' to close), unless DisableGraphing is checked. The first frame of a run adds its Info row once
+    ''' CheckCloseData has offered to save the last recording; then a Data row is added every
+    ''' GraphUpdateRate() seconds of the charger's timer. When the run completes or the charger
+    ''' stops logging, its statistics are calculated for the web submit.
+    ''' </summary>
+    Private Sub RecordData()
+        Select Case Mode(0)
+            Case 6, 7, 8, 9, 11
+            Case Else
+                If Recording Then Recording = False : CalcStatistics()
+                Exit Sub
+        End Select
+        If DisableGraphing.Checked Then Exit Sub
+        If NewCycleNumber Then
+            NewCycleNumber = False
+            Recording = Not CheckCloseData()
+            If Recording Then AddInfoRow()
+        End If
+        If Not Recording Then Exit Sub
+        If CDComplete(0) Then Recording = False : CalcStatistics() : Exit Sub
+        ' A timer that went back (a new cycle) takes a row at once.
+        If ChargeSEC(0) >= GraphRefreshCNT And ChargeSEC(0) < GraphRefreshCNT + GraphUpdateRate() Then Exit Sub
+        GraphRefreshCNT = ChargeSEC(0)
+        AddDataRow()
+        OutputLineCNT += 1
+        GetAllMinMax(OutputLineCNT = 1)
+        If GraphsWin.Visible Then GraphsWin.ShowGraphs()
+    End Sub
+
+    ''' <summary>
+    ''' The run's Info row, from the master's frame and its preset as WebSubmitCopyPreset reads a
+    ''' preset; the first Data row follows on the same frame.
+    ''' </summary>
+    Private Sub AddInfoRow()
+        Dim Info As DataSetChg.InfoRow = DataSetChg.Info.NewRow()
+        Dim PData(101) As Byte
+        Dim CRC32 As Long
+        PresetToBytes(Preset(0), PData, CRC32)
+        Info.StartDateTime = Now
+        Info.SlaveNum = 0
+        Info.PresetLCD = PresetNameL1Text(Preset(0))
+        Info.SinglePack = Packs(0) <= 1
+        Info.UseNodes = UseNodes(0)
+        Info.UseFuel = UseFuel(0)
+        Info.GenerateFuel = GenerateFuel(0)
+        Info.Chemistry = Chem8(0)
+        Info.ChgVolts = LoadChargeVoltsVal(Preset(0))
+        Info.DschVolts = LoadDischargeVoltsVal(Preset(0))
+        Info.Cells = CH1CELLS(0)
+        Info("CRC32") = CRC32
+        Info.Charger = Title
+        Info.Firmware = FirmVersion / 100.0!
+        Info.DataInterval = GraphUpdateRate()
+        Info.PersetVer = LoadVersionVal(Preset(0))
+        Info.LCD1 = RemoveSpaces(PresetChem4(Preset(0)) & PresetNameL1Text(Preset(0)))
+        Info.LCD2 = PresetNameL2AutoText(Preset(0))
+        Info.PresetData = PData
+        DataSetChg.Info.Rows.Add(Info)
+        OutputLineCNT = 0
+        GraphRefreshCNT = ChargeSEC(0) - GraphUpdateRate()
+    End Sub
+
+    ''' <summary>
+    ''' One row of the master's values as ConvertData left them. Cycle counts from 1 (CycleCNT holds
+    ''' the cycles completed), amp-hours are in Ah (AHSUMIN / 2160 is mAh) and fuel in percent.
+    ''' </summary>
+    Private Sub AddDataRow()
+        Dim Row As DataSetChg.DataRow = DataSetChg.Data.NewRow()
+        Row.DateTime = Now
+        Row.SlaveNum = 0
+        Row.Cycle = CycleCNT(0) + 1
+        Row.Mode = Mode(0)
+        Row.SupplyVolts = SupplyVolts(0)
+        Row.LSupplyVolts = LSupplyVolts(0)
+        Row.SupplyAmps = SupplyAmps(0)
+        Row("PWM") = PWM(0)
+        Row("SecTimer") = ChargeSEC(0)
+        Row.AvgCellVolts = AvgCellVolts(0)
+        Row.MaxCellVolts = MaxCellVolts(0)
+        Row.AvgIR = AvgIR(0)
+        Row.FallBackVolts = FallBackVolts(0)
+        Row.CVStarted = CVStarted(0)
+        Row("SlowAmps") = SlowAvgAmps(0)
+        Row.AvgAmps = AvgAmps(0)
+        Row.FastAmps = AMPSADCS(0) / 600.0!
+        Row.SetAmps = SetAmps(0)
+        Row.AhrIN = AHSUMIN(0) / 2160000.0!
+        Row.AhrOUT = AHSUMOUT(0) / 2160000.0!
+        Row.PackVolts = BattPosVolts(0)
+        Row.AvgPackVolts = BattPosAvgVolts(0)
+        Row.Fuel1 = Fuel116(0) / 10.0!
+        Row.Cell1Volts = B1Volts(0) : Row.Cell2Volts = B2Volts(0) : Row.Cell3Volts = B3Volts(0) : Row.Cell4Volts = B4Volts(0)
+        Row.Cell5Volts = B5Volts(0) : Row.Cell6Volts = B6Volts(0) : Row.Cell7Volts = B7Volts(0) : Row.Cell8Volts = B8Volts(0)
+        Row.Cell1IR = mOhm1(0) : Row.Cell2IR = mOhm2(0) : Row.Cell3IR = mOhm3(0) : Row.Cell4IR = mOhm4(0)
+        Row.Cell5IR = mOhm5(0) : Row.Cell6IR = mOhm6(0) : Row.Cell7IR = mOhm7(0) : Row.Cell8IR = mOhm8(0)
+        Row("BP1PWM") = BP1PWM(0) : Row("BP2PWM") = BP2PWM(0) : Row("BP3PWM") = BP3PWM(0) : Row("BP4PWM") = BP4PWM(0)
+        Row("BP5PWM") = BP5PWM(0) : Row("BP6PWM") = BP6PWM(0) : Row("BP7PWM") = BP7PWM(0) : Row("BP8PWM") = BP8PWM(0)
+        Row("Debug1") = Debug1(0)
+        Row("Debug2") = Debug2(0)
+        Row("Debug3") = Debug3(0)
+        DataSetChg.Data.Rows.Add(Row)
     End Sub
 End Class

@@ -66,6 +66,25 @@ Public Class MainFormJobsTests
         End Try
     End Sub
 
+    ' Load removes the Presets tab, but names read for presets 7-25 and T1-T49 still colour their
+    ' Break labels (a name running past position 12 turns it red).
+    <Fact>
+    Public Sub PresetNamesReadAfterLoadColourTheirBreakLabels()
+        Dim f As New MainForm
+        Try
+            f.Show()
+            Application.DoEvents()
+            f.SavePresetNameL1(7, "Long LiPo Name 2200")
+            f.SavePresetNameL1(30, "Long LiPo Name 2200") ' T5
+            f.LoadAllPresets(True, False)
+            Assert.Equal(Color.Red, f.Preset7Break.ForeColor)
+            Assert.Equal(Color.Red, f.PresetT5Break.ForeColor)
+        Finally
+            Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            f.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub PickingAPortSavesItAndOpensIt()
         Dim f As New MainForm

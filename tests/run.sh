@@ -7,7 +7,7 @@ cd "$(dirname "$0")/.."
 dotnet build tests/FENVOVO.Tests.vbproj -nologo -v q || exit 1
 rm -rf /tmp/ftp-test
 bash stubs/ftp/run.sh /tmp/ftp-test || exit 1
-bash stubs/charger/run.sh /dev/ttyUSB0 || { kill "$(cat /tmp/ftp-test.pid)"; exit 1; }
+bash stubs/charger/run.sh /dev/ttyUSB0 410 - 100 || { kill "$(cat /tmp/ftp-test.pid)"; exit 1; }
 export FTP_ROOT=/tmp/ftp-test PATH="$PWD/stubs/bin:$PATH" MONO_IOMAP=all
 rm -rf /tmp/fenvovo-test-home
 HOME=/tmp/fenvovo-test-home LD_PRELOAD="$PWD/stubs/charger/bin/ptyioctl.so" xvfb-run -a mono "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \

@@ -6,7 +6,9 @@
 ' decodes them), presets, options and the error log (.16), the Cal commands and memory dump (.25),
 ' "SelP" and "Se" (.59). Its memory and the charge it runs live only in this process; the
 ' checksums use the program's own CRC16Byte, Inttobin, bintoint and RollLeftC (src/Module1.vb).
-' Usage: mono Charger.exe [FAR_END] [FIRMWARE_VERSION]   (defaults /tmp/charger-pty, 410)
+' Usage: mono Charger.exe [FAR_END [FIRMWARE_VERSION [START [SPEED]]]]   (defaults /tmp/charger-pty, 410)
+' START is a start letter as "Se" takes it (c, d, m, y, F; upper case on the bananas alone), as if
+' pressed on the charger; SPEED (default 1) runs the charge that many times faster.
 Imports System.IO
 Imports System.Threading
 
@@ -34,12 +36,15 @@ Module Charger
     Dim Mode, StartMode, Preset, CycleCNT, RXStatus, PWM, DschPWM As Integer
     Dim Cells As Integer = 4, Packs As Integer = 1
     Dim BP(7) As Byte
-    Dim CDComplete, GenerateFuel, UseNodes, CVStarted As Boolean
+    Dim CDComplete, GenerateFuel, UseNodes, CVStarted, Emptied As Boolean
+    Dim Speed As Double = 1
     Dim Fuel As Double = 300, StartFuel, Amps, AhIn, AhOut, RunSec, RunStart, LastUpdate As Double
 
     Sub Main(ByVal Args() As String)
         Dim FarEnd As String = If(Args.Length > 0, Args(0), "/tmp/charger-pty")
         FirmVersion = If(Args.Length > 1, CInt(Args(1)), 410)
+        If Args.Length > 3 Then Speed = CDbl(Args(3))
+        If Args.Length > 2 Then Button("l"c, Args(2)(0))
         For I = 0 To 14
             PresetWords(I * 256 + 255) = SegmentSum(I)
         Next
@@ -233,16 +238,16 @@ Module Charger
             Case "D"c : StartMode = 1
             Case "M"c : StartMode = 2
             Case "Y"c : StartMode = 3
-            Case "F"c : StartMode = 0
+            Case "F"c : StartMode = 3
             Case Else : Return
         End Select
         GenerateFuel = (StartChr = "F"c)
         UseNodes = Char.IsLower(StartChr)
         If PackChr >= "l"c And PackChr <= "t"c Then Packs = AscW(PackChr) - AscW("l"c) + 1
         Mode = 1 'detecting cells
-        RunStart = Clock.Elapsed.TotalSeconds
+        RunStart = Clock.Elapsed.TotalSeconds * Speed
         RunSec = 0 : AhIn = 0 : AhOut = 0 : CycleCNT = 0 : StartFuel = Fuel
-        CDComplete = False : CVStarted = False
+        CDComplete = False : CVStarted = False : Emptied = False
     End Sub
 
     Sub Reset()
@@ -254,7 +259,7 @@ Module Charger
 
     ' Moves the charge on by the time since the last request.
     Sub Update()
-        Dim Now As Double = Clock.Elapsed.TotalSeconds
+        Dim Now As Double = Clock.Elapsed.TotalSeconds * Speed
         Dim Dt As Double = Now - LastUpdate
         LastUpdate = Now
         Dim Step116 As Double = Dt / 3.6 / (PackmAh * Packs) * 1000 'fuel (0.1 %) per amp over Dt
@@ -264,25 +269,45 @@ Module Charger
             Case 6
                 If Not CDComplete Then
                     ' Constant current, then tapering over the last 15 % as the cells reach their volts.
-                    Amps = SetChgA * Math.Min(1, (1000 - Fuel) / 150 + 0.05)
+                    Amps = ChgSetA() * Math.Min(1, (1000 - Fuel) / 150 + 0.05)
                     CVStarted = Fuel > 850
                     Fuel += Amps * Step116
                     AhIn += 600 * Amps * Dt
-                    If Fuel >= 1000 Then Fuel = 1000 : CDComplete = True
+                    If Fuel >= 1000 Then
+                        Fuel = 1000
+                        ' A Generate Fuel run discharges once more between its two cycles.
+                        If GenerateFuel And CycleCNT = 0 Then Mode = 8 : AhOut = 0 : CVStarted = False Else CDComplete = True
+                    End If
                 End If
             Case 8
                 If Not CDComplete Then
-                    Amps = SetDschA
+                    Amps = DschSetA()
                     Fuel -= Amps * Step116
                     AhOut += 600 * Amps * Dt
                     If Fuel <= 0 Then
                         Fuel = 0
-                        If StartMode = 3 Then Mode = 6 : CycleCNT += 1 Else CDComplete = True
+                        ' A cycle cools down for a minute before its charge.
+                        If StartMode = 3 Then Mode = 11 : RunStart = Now Else CDComplete = True
                     End If
+                End If
+            Case 11
+                If Now - RunStart >= 60 Then
+                    ' The first discharge of a Generate Fuel run only empties the pack for cycle 1.
+                    If Emptied Or Not GenerateFuel Then CycleCNT += 1
+                    Mode = 6 : AhIn = 0 : Emptied = True
                 End If
         End Select
         If Mode <> 0 And Not CDComplete Then RunSec += Dt
     End Sub
+
+    ' A Generate Fuel run charges at 0.5C, then 1C, and discharges at about 2C.
+    Function ChgSetA() As Double
+        Return If(GenerateFuel And CycleCNT = 0, SetChgA / 2, SetChgA)
+    End Function
+
+    Function DschSetA() As Double
+        Return If(GenerateFuel, SetChgA, SetDschA)
+    End Function
 
     Function CellVolts(ByVal Cell As Integer) As Double
         Dim V As Double = 3.3 + 0.9 * Fuel / 1000 + Cell * 0.003
@@ -305,7 +330,7 @@ Module Charger
         Next
         Dim Charging As Boolean = (Mode = 6 And Not CDComplete), Dsch As Boolean = (Mode = 8 And Not CDComplete)
         Put(F, 18, PWM)
-        Put(F, 20, SetChgA * 600)
+        Put(F, 20, ChgSetA() * 600)
         Put(F, 22, SupplyV * 4095 * 16 / HADC)
         Put(F, 24, SupplyV * 4095 / HADC)
         Put(F, 26, 1760 + Amps * 10) 'CPU about 25 C, warming with the current
@@ -327,7 +352,7 @@ Module Charger
         Put(F, 82, PackV * 4095 * 16 / HADC)
         Put(F, 84, AhOut, 4)
         Put(F, 88, Amps * 600)
-        Put(F, 92, SetDschA * 600)
+        Put(F, 92, DschSetA() * 600)
         Put(F, 94, DschPWM)
         Put(F, 102, 65535 - 4500 * Amps / SetChgA)
         Put(F, 104, SupplyV * 4095 / HADC)

@@ -4,7 +4,12 @@
 # program looks for serial ports, and Charger.exe on its far end ($CHARGER_PTY, default
 # /tmp/charger-pty). Their PIDs go to $CHARGER_PTY.pid and their output to $CHARGER_PTY.log.
 # The program must run with LD_PRELOAD=<this dir>/bin/ptyioctl.so to open the port.
-# Usage: stubs/charger/run.sh [PORT [FIRMWARE_VERSION]]   (defaults $CHARGER_PORT or /dev/ttyUSB0; 410)
+# Usage: stubs/charger/run.sh [PORT [FIRMWARE_VERSION [START [SPEED]]]]
+#        (defaults $CHARGER_PORT or /dev/ttyUSB0; 410; idle; 1). START is a start letter as the
+#        program's "Se" command takes it (c charge, d discharge, m monitor, y cycle, F Generate
+#        Fuel; upper case on the bananas alone), pressed on the charger as it starts; SPEED runs
+#        the charge that many times faster (a charge of its 2200 mAh pack at 5 A takes about
+#        50 minutes at 1, a Generate Fuel run about 3 hours).
 #        stubs/charger/run.sh stop                         (ends the two started last)
 here=$(cd "$(dirname "$0")" && pwd)
 far=${CHARGER_PTY:-/tmp/charger-pty}
@@ -22,7 +27,7 @@ rm -f "$far"
 socat pty,raw,echo=0,link="$port" pty,raw,echo=0,link="$far" >"$far.log" 2>&1 &
 socat_pid=$!
 for i in $(seq 50); do [ -e "$far" ] && break; sleep 0.1; done
-mono "$here/bin/Charger.exe" "$far" "${2:-410}" >>"$far.log" 2>&1 &
+mono "$here/bin/Charger.exe" "$far" "${2:-410}" "${@:3}" >>"$far.log" 2>&1 &
 echo "$socat_pid $!" > "$far.pid"
 for i in $(seq 100); do
     grep -q "charger stand-in on" "$far.log" && { echo "socat $socat_pid, charger $! on $port"; exit 0; }

@@ -1,0 +1,121 @@
+Imports System.Reflection
+Imports System.Threading
+Imports FENVOVO
+
+' The charge recorder and the fuel wizard's end, through Timer1_Tick as the program joins them
+' (Load run by Show), against the charger stand-in that tests/run.sh starts idle at 100 times speed.
+Public Class RecorderTests
+
+    Private Shared Function Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    End Function
+
+    Private Shared Sub WaitDoWork(ByVal f As MainForm)
+        Dim Until As Date = Now.AddSeconds(2)
+        Do While CBool(GetType(MainForm).GetField("DoWorkBusy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) And Now < Until
+            Thread.Sleep(2)
+        Loop
+    End Sub
+
+    ' Ticks Timer1 by hand (each tick shows the last frame and starts the next poll) for n frames.
+    Private Shared Sub Frames(ByVal f As MainForm, ByVal n As Integer)
+        For I As Integer = 1 To n
+            WaitDoWork(f)
+            Run(f, "Timer1_Tick", Nothing, Nothing)
+            Application.DoEvents()
+        Next
+    End Sub
+
+    Private Shared Function Started() As MainForm
+        Dim f As New MainForm
+        f.Show()
+        f.Timer1.Enabled = False
+        Run(f, "openport", "/dev/ttyUSB0")
+        Frames(f, 3)
+        Return f
+    End Function
+
+    Private Shared Sub Stop_(ByVal f As MainForm)
+        f.EnterButtonNow = True
+        Frames(f, 3)
+        WaitDoWork(f)
+        f.SerialPort1.Close()
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RowsFollowTheChosenRateOneInfoRowPerRunNoneIdleOrDisabled()
+        Dim f As MainForm = Started()
+        Try
+            f.Update10Sec.Checked = False
+            f.Update60Sec.Checked = True
+            Frames(f, 5)
+            Assert.Equal(0, f.DataSetChg.Data.Rows.Count + f.DataSetChg.Info.Rows.Count)
+
+            f.DisableGraphing.Checked = True
+            f.StartWin.Command = 1 ' START's charge
+            Frames(f, 10)
+            Assert.Equal(0, f.DataSetChg.Data.Rows.Count + f.DataSetChg.Info.Rows.Count)
+
+            f.DisableGraphing.Checked = False
+            Frames(f, 40)
+            Assert.Equal(1, f.DataSetChg.Info.Rows.Count)
+            Assert.Equal(60S, f.DataSetChg.Info(0).DataInterval)
+            Dim Rows As DataRowCollection = f.DataSetChg.Data.Rows
+            Assert.True(Rows.Count >= 3, Rows.Count & " rows")
+            For I As Integer = 1 To Rows.Count - 1
+                Assert.InRange(CInt(Rows(I)("SecTimer")) - CInt(Rows(I - 1)("SecTimer")), 60, 120)
+                Assert.Equal(6S, CType(Rows(I), DataSetChg.DataRow).Mode)
+            Next
+            Assert.True(f.DataSetChg.Data(Rows.Count - 1).AhrIN > f.DataSetChg.Data(0).AhrIN)
+
+            ' A run that stops and starts again, its recording saved, is a new recording.
+            f.EnterButtonNow = True
+            Frames(f, 4)
+            f.DataSetChg.AcceptChanges()
+            Dim FirstStart As Date = f.DataSetChg.Info(0).StartDateTime
+            f.StartWin.Command = 1
+            Frames(f, 10)
+            Assert.Equal(1, f.DataSetChg.Info.Rows.Count)
+            Assert.NotEqual(FirstStart, f.DataSetChg.Info(0).StartDateTime)
+        Finally
+            Stop_(f)
+        End Try
+    End Sub
+
+    ' The wizard's request (Command 2, as GenerateFuelBut_Click leaves it) starts the charger's
+    ' Generate Fuel run; when it completes, GenerateFuelTable builds the fuel table from the
+    ' recording and sends it (Command 10). Its closing message box is closed as it shows. Load
+    ' hides the Tools menu that opens the wizard together with the Presets tab that
+    ' GenerateFuelTable selects, so the tab is put back as it stands wherever the wizard is shown.
+    <Fact>
+    Public Sub GenerateFuelRunEndsInTheFuelTable()
+        Dim f As MainForm = Started()
+        f.ChargerTabs.TabPages.Add(f.TabPresets)
+        Dim Boxes As Integer = 0
+        Dim Closer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler Closer.Tick, Sub()
+                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If Box.Modal Then Boxes += 1 : Box.Close()
+                                    Next
+                                End Sub
+        Try
+            f.Update10Sec.Checked = False
+            f.Update1Sec.Checked = True
+            f.FuelWizardWin.Command = 2
+            Dim Until As Date = Now.AddSeconds(240)
+            Closer.Start()
+            Do While f.FuelWizardWin.Command = 3 Or f.FuelWizardWin.Command = 2
+                Assert.True(Now < Until, "run not ended: " & f.DataSetChg.Data.Rows.Count & " rows")
+                Frames(f, 1)
+            Loop
+            Assert.True(f.DataSetChg.Info(0).GenerateFuel)
+            Assert.Equal(10S, f.FuelWizardWin.Command)
+            Assert.Equal(1, Boxes)
+        Finally
+            Closer.Dispose()
+            Stop_(f)
+        End Try
+    End Sub
+
+End Class
