@@ -140,7 +140,12 @@ Partial Public Class MainForm
             End If
             If FuelWizardWin.Visible Then FuelWizardWin.UpdateStatus()
             ' The wizard's Generate Fuel run (Command 3) has ended once the charger reports it complete.
-            If FuelWizardWin.Command = 3 And CDComplete(0) Then GenerateFuelTable()
+            ' The timer is off while its messages show, as Command stays 3 until it has sent the table.
+            If FuelWizardWin.Command = 3 And CDComplete(0) Then
+                Timer1.Enabled = False
+                GenerateFuelTable()
+                Timer1.Enabled = True
+            End If
             If Not (CommandBusy Or PresetBusy Or SendCode Or StartUpdateBusy) Then
                 DoWorkBusy = True
                 ThreadWork.Start()
