@@ -195,6 +195,7 @@ Partial Public Class MainForm
         GraphRefreshCNT = ChargeSEC(0)
         AddDataRow()
         OutputLineCNT += 1
+        ' The first row of a recording sets the graph's ranges afresh; later rows widen them.
         GetAllMinMax(OutputLineCNT = 1)
         If GraphsWin.Visible Then GraphsWin.ShowGraphs()
     End Sub
