@@ -9,7 +9,7 @@
 #        program's "Se" command takes it (c charge, d discharge, m monitor, y cycle, F Generate
 #        Fuel; upper case on the bananas alone), pressed on the charger as it starts; SPEED runs
 #        the charge that many times faster (a charge of its 2200 mAh pack at 5 A takes about
-#        50 minutes at 1, a Generate Fuel run about 3 hours).
+#        half an hour at 1, a Generate Fuel run over two hours).
 #        stubs/charger/run.sh stop                         (ends the two started last)
 here=$(cd "$(dirname "$0")" && pwd)
 far=${CHARGER_PTY:-/tmp/charger-pty}
