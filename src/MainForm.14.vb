@@ -147,6 +147,7 @@ Partial Public Class MainForm
         UploadGraph.Location = New Point(UploadGraph.Location.X, UploadGraphY + TH - MFH)
         DownloadPresetsBut.Location = New Point(DownloadPresetsBut.Location.X, DownloadPresetsButY + TH - MFH)
         SaveWebBut.Location = New Point(SaveWebBut.Location.X, SaveWebButY + TH - MFH)
+        DownloadInstruction.Top = DownloadPresetsBut.Bottom + 5
         DataFilter.Location = New Point(DataFilter.Location.X, DataFilterY + TH - MFH)
         ErrorLogFilter.Location = New Point(ErrorLogFilter.Location.X, ErrorLogFilterY + TH - MFH)
         CountErrorBut.Location = New Point(CountErrorBut.Location.X, CountErrorButY + TH - MFH)

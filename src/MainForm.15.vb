@@ -389,6 +389,14 @@ Partial Public Class MainForm
             ManualChgAmps(SlaveNum) = 0 : ManualAutoAmps(SlaveNum) = -ADCScaled
         End If
         SlavesFound(SlaveNum) = valbin2(BYTES, 120)
+        ' The unit selectors list the channels the master reports, rebuilt when that changes.
+        If SlaveNum = 0 And SlavesFound(0) <> OldSlavesFound Then
+            OldSlavesFound = SlavesFound(0)
+            For Each Box As ComboBox In {CellsSlaveNumBox, IRSlaveNumBox, SupplySlaveNumBox, TechSlaveNumBox}
+                Box.Items.Clear()
+                Box.Items.AddRange(LoadSlavesRange(True, True))
+            Next
+        End If
         ManualDschAmps(SlaveNum) = valbin2S(BYTES, 122)
         BP1PWM(SlaveNum) = BYTES(124)
         BP2PWM(SlaveNum) = BYTES(125)

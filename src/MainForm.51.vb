@@ -519,10 +519,11 @@ Partial Public Class MainForm
                                 End If
                         End Select
                     End If
-                    ' Trips once a file holds one more data line than the slot has rows; that
-                    ' extra line has already been written to the next slot's first temp row. Fewer
-                    ' lines leave the remaining rows False.
-                    If I > PStart(PStartNum + 1) Then ResOFO = True
+                    ' A file fills the slots from PStartNum on as far as it goes (a backup holds
+                    ' several presets and their segment checksums). Trips once it holds one more
+                    ' data line than the slots up to 75 have rows. Fewer lines leave the remaining
+                    ' rows False.
+                    If I > PStart(76) Then ResOFO = True
                 Loop
             Next
             Try

@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports FENVOVO
 
-' The firmware update and a status poll through MainForm's own serial code, against the charger
-' stand-in that tests/run.sh starts on /dev/ttyUSB0 (stubs/charger/run.sh); the test process runs
-' with LD_PRELOAD=stubs/charger/bin/ptyioctl.so so Mono's SerialPort can use that pty.
+' The firmware update, the port list and status frames through MainForm's own serial code, against
+' the charger stand-in that tests/run.sh starts on /dev/ttyUSB0 (stubs/charger/run.sh); the test
+' process runs with LD_PRELOAD=stubs/charger/bin/ptyioctl.so so Mono's SerialPort can use that pty.
 Public Class ChargerTests
 
     Private Const Port As String = "/dev/ttyUSB0"
@@ -45,21 +45,52 @@ Public Class ChargerTests
         End Try
     End Sub
 
+    ' Picking the charger's port in the list, once Load is done, saves it and opens it with a
+    ' poll; the next status frame decodes into the stand-in's state: 4 cells on a 24 V supply.
     <Fact>
-    Public Sub StatusPollTakesTheFrameAndConvertDataDecodesIt()
+    Public Sub PickedPortOpensAndItsStatusFrameDecodes()
         Dim f As New MainForm
+        Dim Saved As String = GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto")
         Dim lastGood As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "Auto")
         Try
-            Run(f, "openport", Port)
-            Dim polled As Integer = f.FirmVersion
+            GetType(MainForm).GetField("StartupDone", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
+            If Not f.CommList.Items.Contains(Port) Then f.CommList.Items.Add(Port)
+            f.CommList.Text = Port
+            Assert.Equal(Port, GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto"))
+            Assert.True(f.SerialPort1.IsOpen)
+            Assert.InRange(f.FirmVersion, 410, 413) ' the stand-in's version, or the one the update test sent
             Run(f, "DoWork")
             Assert.Equal(0S, f.SlaveRecievedNum)
             Run(f, "ConvertData", 0S)
-            Assert.Equal(polled, f.FirmVersion)
             Assert.Equal(4S, CType(Field(f, "CH1CELLS"), Short())(0))
+            Assert.Equal(24.0, MainForm.SupplyVolts(0), 1)
         Finally
+            SaveSetting(MainForm.RegTitle, "config", "Viewer Serial Port", Saved)
             SaveSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", lastGood)
             f.SerialPort1.Close()
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' The master's frame reports the expansion channels it found, one bit each in word 120; the
+    ' unit selectors then list the master, those channels and Auto Scroll All.
+    <Fact>
+    Public Sub ExpansionChannelsInTheMastersFrameFillTheUnitLists()
+        Dim f As New MainForm
+        Dim lastGood As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "Auto")
+        Try
+            MainForm.MSInBytes(0, 0) = 1 : MainForm.MSInBytes(0, 1) = 154 ' firmware 410
+            MainForm.MSInBytes(0, 121) = 6 ' channels 1 and 2
+            Run(f, "ConvertData", 0S)
+            Dim Listed As String() = {"MASTER", "Expansion Ch. 1", "Expansion Ch. 2", "Auto Scroll All"}
+            Assert.Equal(Listed, f.CellsSlaveNumBox.Items.Cast(Of String))
+            Assert.Equal(Listed, f.TechSlaveNumBox.Items.Cast(Of String))
+        Finally
+            For I As Integer = 0 To 1000
+                MainForm.MSInBytes(0, I) = 0
+            Next
+            MainForm.SlavesFound(0) = 0
+            SaveSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", lastGood)
             f.Dispose()
         End Try
     End Sub

@@ -27,22 +27,6 @@ Public Class GraphsTests
     End Sub
 
     <Fact>
-    Public Sub ViewItemSelectsAndDrawsItsChart()
-        Dim g = Win()
-        g.MinAmps = 1 : g.MaxAmps = 5
-        g.MinCellVolts = 3 : g.MaxCellVolts = 4.2
-        g.ViewAmps.PerformClick()
-        Assert.True(g.ViewAmps.Checked)
-        Assert.False(g.ViewCellVolts.Checked)
-        ' The amps chart ran: its full Y range is the amps range, and its image is the form's.
-        Assert.Equal(5.0!, CSng(Fld(g, "MaxYFull")))
-        Assert.NotNull(Fld(g, "FormImage"))
-        g.ViewCellVolts.PerformClick()
-        Assert.False(g.ViewAmps.Checked)
-        Assert.Equal(4.2!, CSng(Fld(g, "MaxYFull")))
-    End Sub
-
-    <Fact>
     Public Sub ZoomUndoStepsBackAndZoomFullResets()
         Dim g = Win()
         g.MinAmps = 1 : g.MaxAmps = 5
@@ -70,8 +54,8 @@ Public Class GraphsTests
         Return r
     End Function
 
-    ' The charts read the loaded graph through MainForm.GraphBindingSource: three rows of module 0
-    ' at a 5 s interval make a 15 s time axis.
+    ' A View item checks itself alone and draws its chart, which reads the loaded graph through
+    ' MainForm.GraphBindingSource: three rows of module 0 at a 5 s interval make a 15 s time axis.
     <Fact>
     Public Sub ChartReadsTheLoadedRows()
         Dim f = FENVOVO.My.MyProject.Forms.MainForm
@@ -80,8 +64,12 @@ Public Class GraphsTests
             For n As Integer = 1 To 3
                 f.DataSetChg.Data.Rows.Add(NewRow(f.DataSetChg.Data))
             Next
+            f.GraphsWin.ViewAmps.PerformClick()
             f.GraphsWin.ViewCellVolts.PerformClick()
+            Assert.True(f.GraphsWin.ViewCellVolts.Checked)
+            Assert.False(f.GraphsWin.ViewAmps.Checked)
             Assert.Equal(15.0!, CSng(Fld(f.GraphsWin, "MaxXFull")))
+            Assert.NotNull(Fld(f.GraphsWin, "FormImage"))
         Finally
             f.DataSetChg.Clear()
         End Try

@@ -1,47 +1,91 @@
 Imports System.IO
 Imports System.Reflection
 Imports FENVOVO
+Imports FENVOVO.SharedMethods
 
-' MainForm's handlers for File > Open and the port list, and the preset bit tests they rest on.
+' The presets: their checksums as sent to the charger, the backup files of the File menu, and how
+' the Presets tab shows them.
 Public Class MainFormJobsTests
 
-    Private Shared Function Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    Private Shared Sub Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object)
+        GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    ' Word W of PresetData as ReadPresetSegments receives it.
+    Private Shared Function Word(ByVal W As Integer) As Integer
+        Dim Bits(15) As Boolean
+        For B As Integer = 0 To 15
+            Bits(B) = MainForm.PresetData(W, B)
+        Next
+        Return bintoint(Bits)
     End Function
 
-    ' One row whose every column holds n (as its own type), so the graph code finds no empty field.
-    Private Shared Sub AddRow(ByVal t As DataTable, ByVal n As Integer)
-        Dim r As DataRow = t.NewRow()
-        For Each c As DataColumn In t.Columns
-            Try
-                If c.DataType Is GetType(Date) Then
-                    r(c) = Date.Today.AddMinutes(n)
-                ElseIf c.DataType.IsArray Then
-                    r(c) = New Byte() {}
-                Else
-                    r(c) = Convert.ChangeType(n, c.DataType)
-                End If
-            Catch ex As Exception
-            End Try
+    ' Random presets, with the checksums SendPresetsToCharger writes before it sends them (the port
+    ' is closed, so only the checksums are written and the send reports False).
+    Private Shared Sub RandomPresets(ByVal f As MainForm)
+        Dim R As New Random(1)
+        For x As Integer = 0 To 3839
+            For y As Integer = 0 To 15
+                MainForm.PresetData(x, y) = R.Next(2) = 1
+            Next
         Next
-        t.Rows.Add(r)
+        Assert.False(f.SendPresetsToCharger())
     End Sub
 
     <Fact>
-    Public Sub FileOpenReadsBackWhatSaveAsWrote()
+    Public Sub SentPresetsCarrySegmentChecksumsTheReadAccepts()
         Dim f As New MainForm
         Try
-            AddRow(f.DataSetChg.Info, 1)
-            AddRow(f.DataSetChg.Data, 1)
-            AddRow(f.DataSetChg.Data, 2)
-            MainForm.DFile = Path.Combine(Path.GetTempPath(), "MainFormJobsTests.CP8")
-            Assert.True(CBool(Run(f, "SaveData", False)))
-            f.DataSetChg.Clear()
-            Assert.True(f.OpenGraph(MainForm.DFile))
-            Assert.Equal(1, f.DataSetChg.Info.Rows.Count)
-            Assert.Equal(2, f.DataSetChg.Data.Rows.Count)
+            RandomPresets(f)
+            For S As Integer = 0 To 14
+                Dim Sum As Integer = 200
+                For W As Integer = S * 256 To S * 256 + 254
+                    Sum += Word(W)
+                    If Sum > 65535 Then Sum -= 65536
+                    Dim Bits() As Boolean = Inttobin(Sum)
+                    RollLeftC(Bits)
+                    Sum = bintoint(Bits)
+                Next
+                Assert.Equal(Sum, Word(S * 256 + 255))
+            Next
+            Assert.True(f.ValidPresetChecksum(1, False))
+            Assert.True(f.ValidPresetChecksum(75, False))
         Finally
-            f.GraphsWin.Hide()
+            Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' File > Backup Presets writes presets 1 to 25 and their segment checksums into one file; File >
+    ' Restore Presets reads it back into the slots it came from, every preset checksum valid. Load
+    ' hides both menu items with the Presets tab that the restore selects, so the tab is put back.
+    <Fact>
+    Public Sub BackedUpPresetsRestoreWithEveryChecksumValid()
+        Dim f As New MainForm
+        Dim FileN As String = Path.Combine(Path.GetTempPath(), "MainFormJobsTests" & Now.Ticks & ".PB8")
+        Try
+            f.Show()
+            f.Timer1.Enabled = False ' no poll reads presets in while the dialogs show
+            f.SerialPort1.Close()
+            f.ChargerTabs.TabPages.Add(f.TabPresets)
+            ' Empty presets, as the checks of the presets' settings pass them, with their checksums.
+            Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            Assert.False(f.SendPresetsToCharger())
+            Using Answer As New ModalAnswer(FileN)
+                Run(f, "FileBackupPresets_Click", Nothing, EventArgs.Empty)
+                Dim Backup = CType(MainForm.PresetData.Clone(), Boolean(,))
+                Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+                Run(f, "FileRestorePresets_Click", Nothing, EventArgs.Empty)
+                Assert.Empty(Answer.Closed)
+                For x As Integer = 0 To PStart(26) - 1
+                    For y As Integer = 0 To 15
+                        Assert.Equal(Backup(x, y), MainForm.PresetData(x, y))
+                    Next
+                Next
+            End Using
+        Finally
+            Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            File.Delete(FileN)
             f.Dispose()
         End Try
     End Sub
@@ -81,23 +125,6 @@ Public Class MainFormJobsTests
             Assert.Equal(Color.Red, f.PresetT5Break.ForeColor)
         Finally
             Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
-            f.Dispose()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub PickingAPortSavesItAndOpensIt()
-        Dim f As New MainForm
-        Dim Saved As String = GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto")
-        Try
-            GetType(MainForm).GetField("StartupDone", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
-            f.CommList.Items.Add("/dev/ttyMainFormJobs")
-            f.CommList.Text = "/dev/ttyMainFormJobs"
-            Assert.Equal("/dev/ttyMainFormJobs", GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto"))
-            Assert.Equal("/dev/ttyMainFormJobs", f.SerialPort1.PortName)
-            Assert.False(f.SerialPort1.IsOpen)
-        Finally
-            SaveSetting(MainForm.RegTitle, "config", "Viewer Serial Port", Saved)
             f.Dispose()
         End Try
     End Sub

@@ -92,28 +92,21 @@ Public Class RecorderTests
     Public Sub GenerateFuelRunEndsInTheFuelTable()
         Dim f As MainForm = Started()
         f.ChargerTabs.TabPages.Add(f.TabPresets)
-        Dim Boxes As Integer = 0
-        Dim Closer As New System.Windows.Forms.Timer With {.Interval = 200}
-        AddHandler Closer.Tick, Sub()
-                                    For Each Box As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                        If Box.Modal Then Boxes += 1 : Box.Close()
-                                    Next
-                                End Sub
+        Dim Boxes As New ModalAnswer()
         Try
             f.Update10Sec.Checked = False
             f.Update1Sec.Checked = True
             f.FuelWizardWin.Command = 2
             Dim Until As Date = Now.AddSeconds(240)
-            Closer.Start()
             Do While f.FuelWizardWin.Command = 3 Or f.FuelWizardWin.Command = 2
                 Assert.True(Now < Until, "run not ended: " & f.DataSetChg.Data.Rows.Count & " rows")
                 Frames(f, 1)
             Loop
             Assert.True(f.DataSetChg.Info(0).GenerateFuel)
             Assert.Equal(10S, f.FuelWizardWin.Command)
-            Assert.Equal(1, Boxes)
+            Assert.Equal(1, Boxes.Closed.Count)
         Finally
-            Closer.Dispose()
+            Boxes.Dispose()
             Stop_(f)
         End Try
     End Sub
