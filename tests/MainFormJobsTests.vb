@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports FENVOVO
 Imports FENVOVO.SharedMethods
 
-' The presets: their checksums as sent to the charger, the backup files of the File menu, and how
+' The presets: sent to the charger and read back, the backup files of the File menu, and how
 ' the Presets tab shows them.
 Public Class MainFormJobsTests
 
@@ -11,47 +11,32 @@ Public Class MainFormJobsTests
         GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
     End Sub
 
-    ' Word W of PresetData as ReadPresetSegments receives it.
-    Private Shared Function Word(ByVal W As Integer) As Integer
-        Dim Bits(15) As Boolean
-        For B As Integer = 0 To 15
-            Bits(B) = MainForm.PresetData(W, B)
-        Next
-        Return bintoint(Bits)
-    End Function
-
-    ' Random presets, with the checksums SendPresetsToCharger writes before it sends them (the port
-    ' is closed, so only the checksums are written and the send reports False).
-    Private Shared Sub RandomPresets(ByVal f As MainForm)
-        Dim R As New Random(1)
-        For x As Integer = 0 To 3839
-            For y As Integer = 0 To 15
-                MainForm.PresetData(x, y) = R.Next(2) = 1
-            Next
-        Next
-        Assert.False(f.SendPresetsToCharger())
-    End Sub
-
+    ' The Update button's send (SendPresetsToCharger: every checksum, then the segments) and the
+    ' read that follows it: ReadPresetSegments takes the charger's presets only when every segment
+    ' checksum adds up. One bit of preset 3's name is changed on the way and changed back after.
     <Fact>
-    Public Sub SentPresetsCarrySegmentChecksumsTheReadAccepts()
+    Public Sub PresetsSentToTheChargerReadBackWithTheirChecksums()
         Dim f As New MainForm
+        f.Timer1.Enabled = False ' the test reads and sends itself
+        Dim Word As Integer = PStart(3) + 2
         Try
-            RandomPresets(f)
-            For S As Integer = 0 To 14
-                Dim Sum As Integer = 200
-                For W As Integer = S * 256 To S * 256 + 254
-                    Sum += Word(W)
-                    If Sum > 65535 Then Sum -= 65536
-                    Dim Bits() As Boolean = Inttobin(Sum)
-                    RollLeftC(Bits)
-                    Sum = bintoint(Bits)
-                Next
-                Assert.Equal(Sum, Word(S * 256 + 255))
-            Next
-            Assert.True(f.ValidPresetChecksum(1, False))
-            Assert.True(f.ValidPresetChecksum(75, False))
-        Finally
+            Run(f, "openport", "/dev/ttyUSB0")
+            Assert.True(f.ReadPresetSegments())
+            MainForm.PresetData(Word, 0) = Not MainForm.PresetData(Word, 0)
+            Assert.True(f.SendPresetsToCharger())
+            Dim Sent = CType(MainForm.PresetData.Clone(), Boolean(,))
             Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            Assert.True(f.ReadPresetSegments())
+            For x As Integer = 0 To PStart(76) - 1
+                For y As Integer = 0 To 15
+                    Assert.Equal(Sent(x, y), MainForm.PresetData(x, y))
+                Next
+            Next
+        Finally
+            MainForm.PresetData(Word, 0) = Not MainForm.PresetData(Word, 0)
+            f.SendPresetsToCharger()
+            Array.Clear(MainForm.PresetData, 0, MainForm.PresetData.Length)
+            f.SerialPort1.Close()
             f.Dispose()
         End Try
     End Sub
