@@ -78,9 +78,14 @@ Public Class WebTests
 
         Assert.Contains("000000042.xml", f.GetErrorFileNames())
         Assert.True(File.Exists(Path.Combine(ErrorDir, "Errors.xml")))
+
+        ' Download Errors (behind its password) merges Errors.xml with the entry files, one row an ID.
         f.DataSetLog.ErrorLog.Clear()
-        Assert.True(f.DownloadWebFile(f.SubmitWin.ErrorLogURL & "000000042.xml", f.SubmitWin.TempError))
-        f.DataSetLog.ErrorLog.ReadXml(f.SubmitWin.TempError)
+        Using Answer As New ModalAnswer("PASSWORD_PLACEHOLDER")
+            Run(f, "DownloadErrorsBut_Click", Nothing, EventArgs.Empty)
+            Assert.Empty(Answer.Closed)
+        End Using
+        Assert.Equal(1, f.DataSetLog.ErrorLog.Rows.Count)
         Assert.Equal("Safety code seen in a test", CStr(f.DataSetLog.ErrorLog.Rows.Find(42)("Comments")))
     End Sub
 
