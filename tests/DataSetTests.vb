@@ -6,10 +6,6 @@ Imports FENVOVO
 ' File > Open Graph Preset takes the preset a graph was recorded with, keeping the open graph.
 Public Class DataSetTests
 
-    Private Shared Function Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
-    End Function
-
     Private Shared Function InfoRow(ByVal t As DataTable, ByVal cells As Short) As DataRow
         Dim r As DataRow = t.NewRow()
         r("StartDateTime") = Date.Today

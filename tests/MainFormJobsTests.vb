@@ -7,10 +7,6 @@ Imports FENVOVO.SharedMethods
 ' the Presets tab shows them.
 Public Class MainFormJobsTests
 
-    Private Shared Sub Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object)
-        GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
-    End Sub
-
     ' The Update button's send (SendPresetsToCharger: every checksum, then the segments) and the
     ' read that follows it: ReadPresetSegments takes the charger's presets only when every segment
     ' checksum adds up. One bit of preset 3's name is changed on the way and changed back after.

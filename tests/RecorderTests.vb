@@ -6,10 +6,6 @@ Imports FENVOVO
 ' (Load run by Show), against the charger stand-in that tests/run.sh starts idle at 100 times speed.
 Public Class RecorderTests
 
-    Private Shared Function Run(ByVal f As MainForm, ByVal name As String, ParamArray args() As Object) As Object
-        Return GetType(MainForm).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
-    End Function
-
     Private Shared Sub WaitDoWork(ByVal f As MainForm)
         Dim Until As Date = Now.AddSeconds(2)
         Do While CBool(GetType(MainForm).GetField("DoWorkBusy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) And Now < Until

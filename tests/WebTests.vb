@@ -12,11 +12,6 @@ Public Class WebTests
         Return FENVOVO.My.MyProject.Forms.MainForm
     End Function
 
-    ' Runs a private handler or Sub of a form, as its button would.
-    Private Shared Sub Run(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object)
-        target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
-    End Sub
-
     <Fact>
     Public Sub WebPresetAndGraphUploadListDownloadAndDelete()
         Dim f = Win()

@@ -1,0 +1,8 @@
+Imports System.Reflection
+
+' Runs a private handler or Sub of one of the program's forms, as its button or timer would.
+Friend Module PrivateCalls
+    Function Run(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+End Module
