@@ -8,10 +8,6 @@ Public Class ChargerTests
 
     Private Const Port As String = "/dev/ttyUSB0"
 
-    Private Shared Function Field(ByVal f As MainForm, ByVal name As String) As Object
-        Return GetType(MainForm).GetField(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static).GetValue(f)
-    End Function
-
     <Fact>
     Public Sub UpdateFirmwareSendsEveryPageAndTheChargerTakesTheNewVersion()
         Dim f As New MainForm

@@ -7,10 +7,6 @@ Public Class GraphsTests
         Return FENVOVO.My.MyProject.Forms.MainForm.GraphsWin
     End Function
 
-    Private Shared Function Fld(ByVal g As FENVOVO.Graphs, ByVal name As String) As Object
-        Return GetType(FENVOVO.Graphs).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)
-    End Function
-
     Private Shared Sub SetFld(ByVal g As FENVOVO.Graphs, ByVal name As String, ByVal value As Object)
         GetType(FENVOVO.Graphs).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(g, value)
     End Sub
@@ -33,16 +29,16 @@ Public Class GraphsTests
         g.ViewAmps.PerformClick()
         Drag(g, 100, 4, 200, 2)
         Drag(g, 120, 3.5!, 150, 2.5!)
-        Assert.Equal(120.0!, CSng(Fld(g, "MinXOffset")))
+        Assert.Equal(120.0!, CSng(Field(g, "MinXOffset")))
         g.ZoomUndo.PerformClick()
         ' Back to the first box, as offsets from the full range (0 s, 1 A to 5 A).
-        Assert.Equal(100.0!, CSng(Fld(g, "MinXOffset")))
-        Assert.Equal(1.0!, CSng(Fld(g, "MinYOffset")))
-        Assert.Equal(-1.0!, CSng(Fld(g, "MaxYOffset")))
+        Assert.Equal(100.0!, CSng(Field(g, "MinXOffset")))
+        Assert.Equal(1.0!, CSng(Field(g, "MinYOffset")))
+        Assert.Equal(-1.0!, CSng(Field(g, "MaxYOffset")))
         g.ZoomFull.PerformClick()
-        Assert.Equal(0.0!, CSng(Fld(g, "MinXOffset")))
-        Assert.Equal(0.0!, CSng(Fld(g, "MaxYOffset")))
-        Assert.Equal(CShort(-1), CShort(Fld(g, "ZoomLevel")))
+        Assert.Equal(0.0!, CSng(Field(g, "MinXOffset")))
+        Assert.Equal(0.0!, CSng(Field(g, "MaxYOffset")))
+        Assert.Equal(CShort(-1), CShort(Field(g, "ZoomLevel")))
     End Sub
 
     ' A row whose every field is empty or zero, as the typed tables allow no nulls.
@@ -68,8 +64,8 @@ Public Class GraphsTests
             f.GraphsWin.ViewCellVolts.PerformClick()
             Assert.True(f.GraphsWin.ViewCellVolts.Checked)
             Assert.False(f.GraphsWin.ViewAmps.Checked)
-            Assert.Equal(15.0!, CSng(Fld(f.GraphsWin, "MaxXFull")))
-            Assert.NotNull(Fld(f.GraphsWin, "FormImage"))
+            Assert.Equal(15.0!, CSng(Field(f.GraphsWin, "MaxXFull")))
+            Assert.NotNull(Field(f.GraphsWin, "FormImage"))
         Finally
             f.DataSetChg.Clear()
         End Try

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Threading
 Imports FENVOVO
 
@@ -8,7 +7,7 @@ Public Class RecorderTests
 
     Private Shared Sub WaitDoWork(ByVal f As MainForm)
         Dim Until As Date = Now.AddSeconds(2)
-        Do While CBool(GetType(MainForm).GetField("DoWorkBusy", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)) And Now < Until
+        Do While CBool(Field(f, "DoWorkBusy")) And Now < Until
             Thread.Sleep(2)
         Loop
     End Sub
@@ -22,12 +21,27 @@ Public Class RecorderTests
         Next
     End Sub
 
+    ' Ticks Timer1 until the program is in the state asked for, failing after a minute.
+    Private Shared Sub FramesUntil(ByVal f As MainForm, ByVal what As String, ByVal state As Func(Of Boolean))
+        Dim Until As Date = Now.AddSeconds(60)
+        Do Until state()
+            Assert.True(Now < Until, what)
+            Frames(f, 1)
+        Loop
+    End Sub
+
+    ' openport keeps the port open only when the charger answered its poll, and is tried twice as
+    ' Form1_Load does. The first polls read the presets and options; runs start after them.
     Private Shared Function Started() As MainForm
         Dim f As New MainForm
         f.Show()
         f.Timer1.Enabled = False
-        Run(f, "openport", "/dev/ttyUSB0")
-        Frames(f, 3)
+        For Attempt As Integer = 1 To 2
+            Run(f, "openport", "/dev/ttyUSB0")
+            If f.SerialPort1.IsOpen Then Exit For
+        Next
+        Assert.True(f.SerialPort1.IsOpen, "the charger did not answer")
+        FramesUntil(f, "presets and options not read", Function() CBool(Field(f, "PresetsLoaded")) And CBool(Field(f, "OptionsLoaded")))
         Return f
     End Function
 
@@ -50,15 +64,15 @@ Public Class RecorderTests
 
             f.DisableGraphing.Checked = True
             f.StartWin.Command = 1 ' START's charge
+            FramesUntil(f, "charge not started", Function() f.Mode(0) = 6)
             Frames(f, 10)
             Assert.Equal(0, f.DataSetChg.Data.Rows.Count + f.DataSetChg.Info.Rows.Count)
 
             f.DisableGraphing.Checked = False
-            Frames(f, 40)
+            FramesUntil(f, "fewer than 3 rows", Function() f.DataSetChg.Data.Rows.Count >= 3)
             Assert.Equal(1, f.DataSetChg.Info.Rows.Count)
             Assert.Equal(60S, f.DataSetChg.Info(0).DataInterval)
             Dim Rows As DataRowCollection = f.DataSetChg.Data.Rows
-            Assert.True(Rows.Count >= 3, Rows.Count & " rows")
             For I As Integer = 1 To Rows.Count - 1
                 Assert.InRange(CInt(Rows(I)("SecTimer")) - CInt(Rows(I - 1)("SecTimer")), 60, 120)
                 Assert.Equal(6S, CType(Rows(I), DataSetChg.DataRow).Mode)
@@ -67,11 +81,11 @@ Public Class RecorderTests
 
             ' A run that stops and starts again, its recording saved, is a new recording.
             f.EnterButtonNow = True
-            Frames(f, 4)
+            FramesUntil(f, "run not stopped", Function() Not CBool(Field(f, "Recording")))
             f.DataSetChg.AcceptChanges()
             Dim FirstStart As Date = f.DataSetChg.Info(0).StartDateTime
             f.StartWin.Command = 1
-            Frames(f, 10)
+            FramesUntil(f, "second run not recorded", Function() CBool(Field(f, "Recording")))
             Assert.Equal(1, f.DataSetChg.Info.Rows.Count)
             Assert.NotEqual(FirstStart, f.DataSetChg.Info(0).StartDateTime)
         Finally
