@@ -32,7 +32,9 @@ Public Class RecorderTests
 
     ' openport keeps the port open only when the charger answered its poll, and is tried twice as
     ' Form1_Load does. The first polls read the presets and options; runs start after them.
+    ' Window messages still queued for the forms that earlier tests disposed are handled first.
     Private Shared Function Started() As MainForm
+        Application.DoEvents()
         Dim f As New MainForm
         f.Show()
         f.Timer1.Enabled = False
