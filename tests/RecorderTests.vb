@@ -32,9 +32,17 @@ Public Class RecorderTests
 
     ' openport keeps the port open only when the charger answered its poll, and is tried twice as
     ' Form1_Load does. The first polls read the presets and options; runs start after them.
-    ' Window messages still queued for the forms that earlier tests disposed are handled first.
+    ' Mono's LinkLabel painter can throw for a label it has not laid out yet, and Mono answers an
+    ' unhandled exception in a window message with Application.Exit, which closes the form. The
+    ' exceptions are kept instead; Stop_ fails the test on any other.
+    Private Shared ReadOnly Thrown As New List(Of Exception)
+
+    Private Shared Sub Keep(ByVal sender As Object, ByVal e As ThreadExceptionEventArgs)
+        Thrown.Add(e.Exception)
+    End Sub
+
     Private Shared Function Started() As MainForm
-        Application.DoEvents()
+        AddHandler Application.ThreadException, AddressOf Keep
         Dim f As New MainForm
         f.Show()
         f.Timer1.Enabled = False
@@ -53,6 +61,9 @@ Public Class RecorderTests
         WaitDoWork(f)
         f.SerialPort1.Close()
         f.Dispose()
+        RemoveHandler Application.ThreadException, AddressOf Keep
+        Assert.All(Thrown, Sub(e) Assert.Contains("LinkLabelPainter.Draw", e.StackTrace))
+        Thrown.Clear()
     End Sub
 
     <Fact>
