@@ -21,9 +21,10 @@ Public Class RecorderTests
         Next
     End Sub
 
-    ' Ticks Timer1 until the program is in the state asked for, failing after a minute.
-    Private Shared Sub FramesUntil(ByVal f As MainForm, ByVal what As String, ByVal state As Func(Of Boolean))
-        Dim Until As Date = Now.AddSeconds(60)
+    ' Ticks Timer1 until the program is in the state asked for, failing after a minute or the
+    ' seconds given.
+    Private Shared Sub FramesUntil(ByVal f As MainForm, ByVal what As String, ByVal state As Func(Of Boolean), Optional ByVal seconds As Integer = 60)
+        Dim Until As Date = Now.AddSeconds(seconds)
         Do Until state()
             Assert.True(Now < Until, what)
             Frames(f, 1)
@@ -120,11 +121,7 @@ Public Class RecorderTests
             f.Update10Sec.Checked = False
             f.Update1Sec.Checked = True
             f.FuelWizardWin.Command = 2
-            Dim Until As Date = Now.AddSeconds(240)
-            Do While f.FuelWizardWin.Command = 3 Or f.FuelWizardWin.Command = 2
-                Assert.True(Now < Until, "run not ended: " & f.DataSetChg.Data.Rows.Count & " rows")
-                Frames(f, 1)
-            Loop
+            FramesUntil(f, "run not ended", Function() f.FuelWizardWin.Command <> 3 And f.FuelWizardWin.Command <> 2, 240)
             Assert.True(f.DataSetChg.Info(0).GenerateFuel)
             Assert.Equal(10S, f.FuelWizardWin.Command)
             Assert.Equal(1, Boxes.Closed.Count)
