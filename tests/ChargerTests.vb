@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports FENVOVO
 
 ' The firmware update, the port list and status frames through MainForm's own serial code, against
@@ -45,7 +44,7 @@ Public Class ChargerTests
         Dim Saved As String = GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto")
         Dim lastGood As String = GetSetting(MainForm.RegTitle, "config", "Last Good Viewer Serial Port", "Auto")
         Try
-            GetType(MainForm).GetField("StartupDone", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, True)
+            SetField(f, "StartupDone", True)
             If Not f.CommList.Items.Contains(Port) Then f.CommList.Items.Add(Port)
             f.CommList.Text = Port
             Assert.Equal(Port, GetSetting(MainForm.RegTitle, "config", "Viewer Serial Port", "Auto"))

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The Graphs window of the program's MainForm: the View menu picks and draws the chart, and the
 ' zoom stack that a drag (MouseUp) pushes is stepped back by Zoom Undo and cleared by Zoom Full.
 Public Class GraphsTests
@@ -7,19 +5,15 @@ Public Class GraphsTests
         Return FENVOVO.My.MyProject.Forms.MainForm.GraphsWin
     End Function
 
-    Private Shared Sub SetFld(ByVal g As FENVOVO.Graphs, ByVal name As String, ByVal value As Object)
-        GetType(FENVOVO.Graphs).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(g, value)
-    End Sub
-
     ' A drag that ends at (x2, y2) after starting at (x1, y1), in chart units, as MouseMove leaves it.
     Private Shared Sub Drag(ByVal g As FENVOVO.Graphs, ByVal x1 As Single, ByVal y1 As Single, ByVal x2 As Single, ByVal y2 As Single)
-        SetFld(g, "UpperLeft_X", x1)
-        SetFld(g, "UpperLeft_Y", y1)
-        SetFld(g, "MouseLoc_X", x2)
-        SetFld(g, "MouseLoc_Y", y2)
-        SetFld(g, "ZoomBoxShowing", True)
-        SetFld(g, "ZoomBoxCNT", CShort(5))
-        GetType(FENVOVO.Graphs).GetMethod("Graphs_MouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {g, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        SetField(g, "UpperLeft_X", x1)
+        SetField(g, "UpperLeft_Y", y1)
+        SetField(g, "MouseLoc_X", x2)
+        SetField(g, "MouseLoc_Y", y2)
+        SetField(g, "ZoomBoxShowing", True)
+        SetField(g, "ZoomBoxCNT", CShort(5))
+        Run(g, "Graphs_MouseUp", g, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
     End Sub
 
     <Fact>

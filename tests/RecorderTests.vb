@@ -31,8 +31,6 @@ Public Class RecorderTests
         Loop
     End Sub
 
-    ' openport keeps the port open only when the charger answered its poll, and is tried twice as
-    ' Form1_Load does. The first polls read the presets and options; runs start after them.
     ' Mono's LinkLabel painter can throw for a label it has not laid out yet, and Mono answers an
     ' unhandled exception in a window message with Application.Exit, which closes the form. The
     ' exceptions are kept instead; Stop_ fails the test on any other.
@@ -42,6 +40,8 @@ Public Class RecorderTests
         Thrown.Add(e.Exception)
     End Sub
 
+    ' openport keeps the port open only when the charger answered its poll, and is tried twice as
+    ' Form1_Load does. The first polls read the presets and options; runs start after them.
     Private Shared Function Started() As MainForm
         AddHandler Application.ThreadException, AddressOf Keep
         Dim f As New MainForm
