@@ -162,7 +162,7 @@ Public Class ChooseCycle
                 MsgBox("Please select which data to export.", vbInformation, MainForm.Title)
             Case Else
                 SaveDialog.FileName = ShortFileNamewoEXT(ExpFile)
-                SaveDialog.InitialDirectory = Dir(ExpFile)
+                SaveDialog.InitialDirectory = FileDirectory(ExpFile)
                 ' The dialog's own overwrite prompt is off, so the prompt is handled here. No
                 ' reopens the dialog, Cancel abandons the export, and Yes overwrites the file.
                 While Exit1 = True
