@@ -27,6 +27,8 @@ Public Class FuelWizard
                 ClearGenerateFuelFlag()
                 Command = 0
                 Me.Hide()
+            Else
+                e.Cancel = True
             End If
         Else
             Me.Hide()
@@ -41,7 +43,7 @@ Public Class FuelWizard
     End Sub
 
     Private Sub CancelBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelBut.Click
-        If Command <> 10 And Command >= 2 And Command < 98 And MainForm.Mode(0) <> 0 Then
+        If Command <> 10 And Command >= 2 And Command < 90 And MainForm.Mode(0) <> 0 Then
             If MsgBox("Canceling this wizard will stop generating fuel." & vbNewLine & vbNewLine & "Do you want to cancel generating fuel?.", MsgBoxStyle.YesNoCancel, MainForm.Title) = MsgBoxResult.Yes Then
                 MainForm.EnterButtonNow = True
                 ClearGenerateFuelFlag()
@@ -326,7 +328,7 @@ Public Class FuelWizard
             Case MainForm.SlavesFound(0) > 0
                 Error1 = True
                 MsgBox("A Slave " & MainForm.Title & " has been found." & vbNewLine & vbNewLine & "Only Generate Fuel with a single Master Charger.", MsgBoxStyle.Critical, MainForm.Title)
-            Case InStr(TemplatePreset.Text, " Empty Preset ", CompareMethod.Text) > 0
+            Case InStr(TemplatePreset.Text, " Empty Preset", CompareMethod.Text) > 0
                 Error1 = True
                 MsgBox("The Template Preset is Empty.", MsgBoxStyle.Critical, MainForm.Title)
             Case MainForm.PresetErrors
@@ -494,6 +496,17 @@ Public Class FuelWizard
 
         ' Stop and report errors.
         If Error1 Then
+            If TempPreset Then
+                For i = 0 To 49
+                    For j = 0 To 15
+                        MainForm.PresetData(NPreset + i, j) = PresetDataBackup(i, j)
+                    Next j
+                Next i
+                MainForm.SaveAllChecksums()
+                MainForm.UpdatePresetNames(CType(NewPreset.SelectedIndex + 1, Short), True)
+                MainForm.CheckPresetErrors(MainForm.PresetSelected, True)
+                MainForm.ChangePreset(MainForm.PresetSelected, True)
+            End If
             ' Any failure resets Command to 0, so closing or cancelling afterwards hides the form
             ' without a prompt.
             Command = 0
