@@ -93,6 +93,7 @@ Partial Public Class Graphs
         'now to the actual drawing of the graph - first the lines
         For N = 4 To 26
             ' The pens are rebuilt for every line, passing N * 3 (12 to 78) to ShadeLine.
+            GridPen.Dispose() : AxisPen.Dispose()
             GridPen = New Pen(ShadeLine(N * 3, GridColorDialog.Color), 1)
             AxisPen = New Pen(ShadeLine(N * 3, GridColorDialog.Color), 2)
 
@@ -296,9 +297,9 @@ Partial Public Class Graphs
                             If T_Track < TopValue And Ly(N) > TopValue Then T_Track = TopValue
                             Lx(N) = B_Track
                             Ly(N) = T_Track
-                            DP1 = Int((TopValue - b(N, TrackPos)) * PixScale)
-                            DP2 = Int((TopValue - b(N, TrackPos + CellRange)) * PixScale)
-                            If B_Track >= BottomValue And B_Track <= TopValue And T_Track >= BottomValue And T_Track <= TopValue Then g.DrawLine(CellPen(N), N1 - 4, DP1 + T_Margin + 17, N1, DP2 + T_Margin + 17)
+                            DP1 = Int((TopValue - B_Track) * PixScale)
+                            DP2 = Int((TopValue - T_Track) * PixScale)
+                            If B_Track >= BottomValue And B_Track <= TopValue And T_Track >= BottomValue And T_Track <= TopValue Then g.DrawLine(CellPen(CellCntr + N), N1 - 4, DP1 + T_Margin + 17, N1, DP2 + T_Margin + 17)
                         Else                    'we have live data in cells 0 through 10 that are wired to the battery
                             B_Track = CellIR(N, TrackPos)
                             T_Track = CellIR(N, TrackPos + CellRange)
@@ -316,7 +317,7 @@ Partial Public Class Graphs
                             Ly(N) = T_Track
                             DP1 = Int((TopValue - B_Track) * PixScale)
                             DP2 = Int((TopValue - T_Track) * PixScale)
-                            If B_Track >= BottomValue And B_Track <= TopValue And T_Track >= BottomValue And T_Track <= TopValue Then g.DrawLine(CellPen(N), N1 - 4, DP1 + T_Margin + 17, N1, DP2 + T_Margin + 17)
+                            If B_Track >= BottomValue And B_Track <= TopValue And T_Track >= BottomValue And T_Track <= TopValue Then g.DrawLine(CellPen(CellCntr + N), N1 - 4, DP1 + T_Margin + 17, N1, DP2 + T_Margin + 17)
                         End If
                     Loop
                     TrackPos = TrackPos + CellRange
@@ -327,6 +328,8 @@ Partial Public Class Graphs
             CellCntr = CellCntr + ChgCells
         Next
         Call DrawStats(g, True, PageH, PageW, OnScreen)           'always draw the lable when there is a chance for a change
+        GridPen.Dispose() : AxisPen.Dispose()
+        g.Dispose()
         Busy = False
 
     End Sub
@@ -385,6 +388,7 @@ Partial Public Class Graphs
         T_Value = TopValue
         B_Value = BottomValue
 
+        Call GetInfo(0)
         'leftside of axis MinXOffset > add to left > move left
         L_Time = 0 + MinXOffset  'initial start time for graph
         'T_Time is always the current time it represents total 
@@ -536,6 +540,7 @@ Partial Public Class Graphs
             End If
         Next SList
         Call DrawStats(g, False, PageH, PageW, OnScreen)
+        g.Dispose()
         Busy = False
 
     End Sub
