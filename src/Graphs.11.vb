@@ -13,6 +13,7 @@ Partial Public Class Graphs
 
         Dim D As Bitmap = Nothing
         Dim G As Graphics = Me.CreateGraphics
+        G.Dispose()
 
         Dim Iform As Imaging.ImageFormat
         Iform = Imaging.ImageFormat.Bmp
