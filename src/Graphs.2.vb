@@ -45,6 +45,13 @@ Partial Public Class Graphs
     End Sub
 
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
-        
+        Try
+            If disposing Then
+                graph_font.Dispose()
+                stats_font.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
     End Sub
 End Class
