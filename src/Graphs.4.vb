@@ -213,6 +213,8 @@ Partial Public Class Graphs
         ' thicker pen and a label showing VoltsTop minus 1, 6, 11, 16 or 21 increments. The time
         ' ticks below reuse LargeBlackPen1 as the Pframe 26 pass leaves it.
         For Pframe = 4 To 26
+            LargeBlackPen.Dispose()
+            LargeBlackPen1.Dispose()
             LargeBlackPen = New Pen(ShadeLine(Pframe * 3, GridColorDialog.Color), 1)     'make light cyan line
             LargeBlackPen1 = New Pen(ShadeLine(Pframe * 3, GridColorDialog.Color), 2)    'make light cyan line
             If (Pframe / 5 = Int((Pframe / 5))) Then
@@ -338,8 +340,8 @@ Partial Public Class Graphs
                 ' The frames are cleared per module so a module's traces do not carry the previous
                 ' module's last values.
                 For Offset = 1 To 16
-                    XFrames(Offset) = 0                'initialize arrays graphing time and value for each cell
-                    YFrames(Offset) = 0                'initialize arrays graphing time and value for each cell
+                    XFrames(Offset) = VoltsBottom      'initialize arrays graphing time and value for each cell
+                    YFrames(Offset) = VoltsBottom      'initialize arrays graphing time and value for each cell
                 Next
                 For Pframe = 64 To (PageW - 30 - 30) Step 4            'sample every X Pixel and draw graph
                     If UseNodes = True Then                             'option exists in graphing settings
@@ -465,6 +467,9 @@ Partial Public Class Graphs
         Next  'ExpNum
 
         DrawStats(g, True, PageH, PageW, OnScreen) 'draw stats for saving into database
+        LargeBlackPen.Dispose()
+        LargeBlackPen1.Dispose()
+        g.Dispose()
 
         ' Busy is cleared only here, after a complete draw.
         Busy = False                                                                                                                        'set semaphore for retry limit
