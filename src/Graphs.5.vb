@@ -79,6 +79,8 @@ Partial Public Class Graphs
         ' This draws 23 rows, i from 4 to 26, spaced over 22 gaps. Rows where i is a multiple of 5
         ' get a voltage label and a 2-pixel pen, and the shade changes with i.
         For i = 4 To 26
+            GridPen.Dispose()
+            CyclePen.Dispose()
             GridPen = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 1)
             CyclePen = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 2)
             If i / 5 = Int(i / 5) Then
@@ -374,7 +376,7 @@ Partial Public Class Graphs
                                         ii = Int(17 + (CellSpacing - PrevCellV) * mspan)
                                         iii = Int(17 + (CellSpacing - CellV) * mspan)
                                         If PrevCellV >= VSpacing And PrevCellV <= CellSpacing And _
-                                        CellV >= VSpacing And CellV < CellSpacing Then DrawOn.DrawLine(CellPen(Cell), i - 4, ii + T_Margin, i, iii + T_Margin)
+                                        CellV >= VSpacing And CellV <= CellSpacing Then DrawOn.DrawLine(CellPen(Cell), i - 4, ii + T_Margin, i, iii + T_Margin)
 
 
                                     Loop
@@ -406,6 +408,9 @@ Partial Public Class Graphs
         End If
 
         DrawStats(DrawOn, True, PageH, PageW, OnScreen)
+        GridPen.Dispose()
+        CyclePen.Dispose()
+        DrawOn.Dispose()
 
         Busy = False
 
@@ -437,6 +442,7 @@ Partial Public Class Graphs
         Charger = ""
         PSLimit = 0.0
         SlaveNum = 0
+        DataInterval = 0
 
         If InfoRow IsNot Nothing Then
 
