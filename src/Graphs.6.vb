@@ -74,18 +74,18 @@ Partial Public Class Graphs
         If Ahr > MaxAmpHours Then Ahr = MaxAmpHours
         For Pos = RowNum To MainForm.GraphBindingSource.Count - 1
             ' Charge looks for the first mode 6 row in this cycle with AhrIN above Ahr; discharge
-            ' uses mode 8 and AhrOUT. Rows are read from DataSetChg.Data by position.
-            If MainForm.DataSetChg.Data(Pos).Cycle = Cycle Then
+            ' uses mode 8 and AhrOUT. Rows are read through the filtered GraphBindingSource view.
+            If MainForm.GraphBindingSource.Item(Pos).row.Cycle = Cycle Then
                 If Charge Then
-                    If MainForm.DataSetChg.Data(Pos).Mode = 6 Then
-                        If MainForm.DataSetChg.Data(Pos).AhrIN > Ahr Then
+                    If MainForm.GraphBindingSource.Item(Pos).row.Mode = 6 Then
+                        If MainForm.GraphBindingSource.Item(Pos).row.AhrIN > Ahr Then
                             Found = True
                             Exit For
                         End If
                     End If
                 Else
-                    If MainForm.DataSetChg.Data(Pos).Mode = 8 Then
-                        If MainForm.DataSetChg.Data(Pos).AhrOUT > Ahr Then
+                    If MainForm.GraphBindingSource.Item(Pos).row.Mode = 8 Then
+                        If MainForm.GraphBindingSource.Item(Pos).row.AhrOUT > Ahr Then
                             Found = True
                             Exit For
                         End If
@@ -97,7 +97,7 @@ Partial Public Class Graphs
         ' If no row is found, the result is 0 and RowNum keeps its stepped-back value.
         If Found Then
             RowNum = Pos
-            MaxCellvsAhrV = MainForm.DataSetChg.Data(Pos).MaxCellVolts
+            MaxCellvsAhrV = CType(MainForm.GraphBindingSource.Item(Pos).row, DataSetChg.DataRow).MaxCellVolts
         End If
 
     End Function
@@ -110,7 +110,7 @@ Partial Public Class Graphs
         If RowNum > 1 Then RowNum -= 1
         If Ahr > MaxAmpHours Then Ahr = MaxAmpHours
         For Pos = RowNum To MainForm.GraphBindingSource.Count - 1
-            ' Rows are read through the filtered GraphBindingSource view, unlike MaxCellvsAhrV.
+            ' Rows are read through the filtered GraphBindingSource view.
             If MainForm.GraphBindingSource.Item(Pos).row.Cycle = Cycle Then
                 If Charge Then
                     If MainForm.GraphBindingSource.Item(Pos).row.Mode = 6 Then
@@ -302,6 +302,8 @@ Partial Public Class Graphs
         MaxXFull = T_Time
         For iListPointer = 4 To NumberOfRows
 
+            thin_pen.Dispose()
+            thick_pen.Dispose()
             thin_pen = New Pen(ShadeLine(CShort(iListPointer * 3), GridColorDialog.Color), 1)
             thick_pen = New Pen(ShadeLine(CShort(iListPointer * 3), GridColorDialog.Color), 2)
 
@@ -494,6 +496,10 @@ Partial Public Class Graphs
         Next
 
         DrawStats(PageGraphs, False, PageH, PageW, OnScreen)
+
+        thin_pen.Dispose()
+        thick_pen.Dispose()
+        PageGraphs.Dispose()
 
         Busy = False
 
