@@ -104,7 +104,9 @@ Partial Public Class Graphs
         ' which gives labels at 1, 6, 11, 16 and 21 ticks below TopVal. In the example that is 14,
         ' 13, 12, 11 and 10.
         For i = 4 To 26
+            MyPen.Dispose()
             MyPen = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 1)
+            MyPen2.Dispose()
             MyPen2 = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 2)
             If i / 5 = Int(i / 5) Then
                 g.DrawString(ScaleVolts(valposition, TopVal), graph_font, ColorBrush(TextColorDialog.Color), 5.0, valtextplacement)
@@ -236,8 +238,8 @@ Partial Public Class Graphs
                     yVal = 0
                 End If
 
-                yLast = 0
-                YVal2 = 0
+                yLast = PackVolts(0)
+                YVal2 = PackVolts(CInt(yStep))
 
                 For i = 64 To PageW - 30 - 30.0F Step 4
 
@@ -277,6 +279,9 @@ Partial Public Class Graphs
 
         ' Stats are drawn last so they sit over the grid and the traces.
         DrawStats(g, False, PageH, PageW, OnScreen)
+        MyPen.Dispose()
+        MyPen2.Dispose()
+        g.Dispose()
 
         Busy = False
 
@@ -361,7 +366,9 @@ Partial Public Class Graphs
         R_Time = T_Time + MaxXOffset
 
         For i = 4 To 26
+            MyPen.Dispose()
             MyPen = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 1)
+            MyPen2.Dispose()
             MyPen2 = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 2)
             If i / 5 = Int(i / 5) Then
                 g.DrawString(ScaleVolts(yvvv, TopVal), graph_font, ColorBrush(TextColorDialog.Color), 5.0, valtextplacement)
@@ -482,10 +489,10 @@ Partial Public Class Graphs
 
                 ' The two traces keep separate previous values so that pinning one never depends
                 ' on the other.
-                yLast = 0
-                yLast1 = 0
-                YVal2 = 0
-                vtage202 = 0
+                yLast = SupplyVolts(0)
+                yLast1 = LSupplyVolts(0)
+                YVal2 = SupplyVolts(CInt(yStep))
+                vtage202 = LSupplyVolts(CInt(yStep))
                 For i = 64 To PageW - 30 - 30.0F Step 4
 
                     v1 = SupplyVolts(CInt(Yvalx))
@@ -544,6 +551,9 @@ Partial Public Class Graphs
         Next
 
         DrawStats(g, False, PageH, PageW, OnScreen)
+        MyPen.Dispose()
+        MyPen2.Dispose()
+        g.Dispose()
 
         Busy = False
 
