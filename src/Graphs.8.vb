@@ -72,6 +72,7 @@ Partial Public Class Graphs
         ' and 25 are bold and labelled.
         For i = 4 To 26
             pen = New Pen(ShadeLine(CShort(i * 3), GridColorDialog.Color), 1)
+            boldgridpen.Dispose()
             boldgridpen = New Pen(ShadeLine(CShort(i * 3), GridColorDialog.Color), 2)   ' Pen color and weidth for the grid
             If (i / 5 = Int(i / 5)) Then                                                ' Increase intensity of pen color every lines
                 g.DrawString(ScaleAmps(ysupplystart, ytop), graph_font, ColorBrush(TextColorDialog.Color), 5, xn)
@@ -79,6 +80,7 @@ Partial Public Class Graphs
             Else
                 g.DrawLine(pen, 60, CSng(xn + 7), (PageW - 30) - 30.0F, CSng(xn + 7))    ' Draw gridlines
             End If
+            pen.Dispose()
 
             ysupplystart = ysupplystart - ystep
             ' The plot height is PageH - 300 (60 + B_Margin + T_Margin). For PageH 700 the lines
@@ -183,10 +185,10 @@ Partial Public Class Graphs
                     YPos = 0                                           ' Always plot something
                 End If
 
-                ' Both previous values start at 0, so the first column's clipping is judged
-                ' against 0.
-                y1R = 0
-                y2R = 0
+                ' Both previous values start at the first samples, so the first column is not
+                ' clipped against them.
+                y1R = SupplyAmps(CInt(t))
+                y2R = SupplyAmps(CInt(t + step_size))
                 For x = 64 To (PageW - 30 - 30.0F) Step 4                 ' start and x and stop at x and step between 
                     y1 = SupplyAmps(CInt(t))
                     y2 = SupplyAmps(CInt(t + step_size))
@@ -220,6 +222,9 @@ Partial Public Class Graphs
             End If
         Next b
         DrawStats(g, False, PageH, PageW, OnScreen)
+        boldgridpen.Dispose()
+        gridpen.Dispose()
+        g.Dispose()
         Busy = False
     End Sub
 
@@ -277,6 +282,7 @@ Partial Public Class Graphs
         For i = 4 To 26
 
             pen = New Pen(ShadeLine(CShort(i * 3), GridColorDialog.Color), 1)
+            boldgridpen.Dispose()
             boldgridpen = New Pen(ShadeLine(CShort(i * 3), GridColorDialog.Color), 2) ' Pen color and weidth for the grid
             If (i / 5 = Int(i / 5)) Then                                                ' Increase intensity of pen color every lines
                 g.DrawString(ScaleVolts(fallbackstart, ytop), graph_font, ColorBrush(TextColorDialog.Color), 5, xn)
@@ -284,6 +290,7 @@ Partial Public Class Graphs
             Else
                 g.DrawLine(pen, 60, CSng(xn + 7), (PageW - 30) - 30.0F, CSng(xn + 7))    ' Draw gridlines
             End If
+            pen.Dispose()
 
             fallbackstart = fallbackstart - ystep
             xn = xn + ((PageH - 60) - B_Margin - T_Margin) / 22
@@ -376,8 +383,8 @@ Partial Public Class Graphs
                 Else
                     YPos = 0                                           ' Always plot something
                 End If
-                y1R = 0
-                y2R = 0
+                y1R = FallBackVolts(CInt(t))
+                y2R = FallBackVolts(CInt(t + step_size))
                 For x = 64 To (PageW - 30 - 30.0F) Step 4                 ' start and x and stop at x and step between 
                     y1 = FallBackVolts(CInt(t))
                     y2 = FallBackVolts(CInt(t + step_size))
@@ -408,6 +415,9 @@ Partial Public Class Graphs
         Next b
 
         DrawStats(g, False, PageH, PageW, OnScreen)
+        boldgridpen.Dispose()
+        gridpen.Dispose()
+        g.Dispose()
         Busy = False
     End Sub
 
