@@ -109,6 +109,7 @@ Partial Public Class Graphs
             PrtCenter(MainForm.DataSetChg.Info(0).CalculatedError)
         End If
         DrawStats(gStats, False, PageH, PageW, OnScreen)
+        gStats.Dispose()
         Busy = False
 
     End Sub
@@ -223,6 +224,8 @@ Partial Public Class Graphs
         ' thick, labelled line.
         For Temp = 4 To 26
             'draw the lines along the left   
+            GridThin.Dispose()
+            GridThick.Dispose()
             GridThin = New Pen(ShadeLine(Temp * 3, GridColorDialog.Color), 1)
             GridThick = New Pen(ShadeLine(Temp * 3, GridColorDialog.Color), 2)
 
@@ -340,10 +343,10 @@ Partial Public Class Graphs
                 Else
                     Y = 0
                 End If
-                Dim Yprev1 As Single = 0
-                Dim Yprev2 As Single = 0
-                Dim Yprev3 As Single = 0
-                Dim Yprev4 As Single = 0
+                Dim Yprev1 As Single = AhIN(CInt(X))
+                Dim Yprev2 As Single = AhIN(CInt(X + Xinc))
+                Dim Yprev3 As Single = AhOUT(CInt(X))
+                Dim Yprev4 As Single = AhOUT(CInt(X + Xinc))
                 Dim YS1, YS2, YS3, YS4 As Single
                 ' Each pass draws a 4-pixel segment ending at Temp, so the first segment starts at
                 ' 60, the left grid edge. X advances by Xinc per pass, so it runs from 0 to about
@@ -352,7 +355,7 @@ Partial Public Class Graphs
                     YS1 = AhIN(CInt(X))
                     YS2 = AhIN(CInt(X + Xinc))
                     ' A point that crossed MinY or MaxY since the previous step is pinned to that
-                    ' limit, so the trace ends at the grid edge. Yprev starts at 0.
+                    ' limit, so the trace ends at the grid edge. Yprev starts at the first point.
                     If YS1 < MinY And Yprev1 > MinY Then YS1 = MinY
                     If YS1 > MaxY And Yprev1 < MaxY Then YS1 = MaxY
                     If YS1 > MinY And Yprev1 < MinY Then YS1 = MinY
@@ -398,6 +401,9 @@ Partial Public Class Graphs
             End If
         Next
         DrawStats(g, False, PageH, PageW, OnScreen)
+        GridThin.Dispose()
+        GridThick.Dispose()
+        g.Dispose()
 
         Busy = False
     End Sub
