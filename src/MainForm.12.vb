@@ -513,6 +513,7 @@ Partial Public Class MainForm
             If OpenedFirm = True Then
                 Dim DetectCNT As Short
                 For DetectCNT = 1 To 3 'try 3 times
+                    WriteTimeout = False
                     System.Threading.Thread.Sleep(100)
                     Try
                         SerialPort1.DiscardInBuffer()
