@@ -246,6 +246,7 @@ Partial Public Class MainForm
         Else
             If ShowGraphsWin = True Then
                 GraphsWin.Show()
+                ShowGraphsWin = False
             End If
         End If
 
@@ -255,6 +256,7 @@ Partial Public Class MainForm
         Else
             If ShowStartWin = True Then
                 StartWin.Show()
+                ShowStartWin = False
             End If
         End If
 
@@ -264,6 +266,7 @@ Partial Public Class MainForm
         Else
             If ShowChooseCycleWin = True Then
                 ChooseCycleWin.Show()
+                ShowChooseCycleWin = False
             End If
         End If
 
@@ -273,6 +276,7 @@ Partial Public Class MainForm
         Else
             If ShowFuelWizardWin = True Then
                 FuelWizardWin.Show()
+                ShowFuelWizardWin = False
             End If
         End If
 
@@ -282,6 +286,7 @@ Partial Public Class MainForm
         Else
             If ShowWebSubmitWin = True Then
                 WebSubmitWin.Show()
+                ShowWebSubmitWin = False
             End If
         End If
 
@@ -291,6 +296,7 @@ Partial Public Class MainForm
         Else
             If ShowWebEditWin = True Then
                 WebEditWin.Show()
+                ShowWebEditWin = False
             End If
         End If
 
@@ -300,6 +306,7 @@ Partial Public Class MainForm
         Else
             If ShowSubmitWin = True Then
                 SubmitWin.Show()
+                ShowSubmitWin = False
             End If
         End If
 
@@ -309,6 +316,7 @@ Partial Public Class MainForm
         Else
             If ShowSubmitPCWin = True Then
                 SubmitPCWin.Show()
+                ShowSubmitPCWin = False
             End If
         End If
 
@@ -318,6 +326,7 @@ Partial Public Class MainForm
         Else
             If ShowCalibrationWin = True Then
                 CalibrationWin.Show()
+                ShowCalibrationWin = False
             End If
         End If
 
@@ -327,6 +336,7 @@ Partial Public Class MainForm
         Else
             If ShowVersionWin = True Then
                 VersionWin.Show()
+                ShowVersionWin = False
             End If
         End If
 
@@ -336,6 +346,7 @@ Partial Public Class MainForm
         Else
             If ShowBanannaWin = True Then
                 BanannaWin.Show()
+                ShowBanannaWin = False
             End If
         End If
 
