@@ -145,9 +145,9 @@ Partial Public Class MainForm
         ' T1 comes from offset 78, out of field order, because it is needed here to extend the
         ' charge timer.
         T1 = valbin2(BYTES, 78)
-        ' At 64799 or above, the timer is T2 - 64800 plus T1 whole TrickleTimeout2Val periods. For
+        ' At 64800 or above, the timer is T2 - 64800 plus T1 whole TrickleTimeout2Val periods. For
         ' example, T2 = 64850 and T1 = 3 give 50 + 3 * TrickleTimeout2Val.
-        If T2 >= 64799 Then     'also if we drop out and adc back we need to keep time
+        If T2 >= 64800 Then     'also if we drop out and adc back we need to keep time
             ChargeSEC(SlaveNum) = T2 - 64800 + (T1 * TrickleTimeout2Val)
         Else
             ChargeSEC(SlaveNum) = T2
