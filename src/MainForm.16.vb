@@ -478,7 +478,7 @@ Partial Public Class MainForm
                     CRC16Byte(Dx(J), CRC16)
                 Next
                 If Dx(260) * 256 + Dx(261) = CRC16 Then
-                    For I = 0 To 128
+                    For I = 0 To 127
                         EEPROM(I) = Dx(I * 2 + 4) * 256 + Dx(I * 2 + 5)
                         EEPROMmsb(I) = Dx(I * 2 + 4)
                         EEPROMlsb(I) = Dx(I * 2 + 5)
