@@ -106,7 +106,7 @@ Partial Public Class MainForm
         OutStr &= vbNewLine & "F_SUPPLYCAL       DW    " & PrintCalU(EEPROM(53)) & "    //53"
         SigTemp = EEPROMlsb(54)
         ' Treats the low byte as signed, so 250 becomes -6.
-        If SigTemp > 128 Then SigTemp -= 256S
+        If SigTemp > 127 Then SigTemp -= 256S
         ' The offset is shown as the temperature change it makes at a reading of 1750, not as a
         ' raw temperature.
         OutStr &= vbNewLine & "F_TEMPCAL         DB    " & PrintCalU(CShort(SigTemp)) & "    //54   " & Format(CPUTempF(1750 + SigTemp) - CPUTempF(1750), "0.0F")
