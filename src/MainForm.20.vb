@@ -12,6 +12,8 @@ Imports System.Threading
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
+    Private TempLabelFont As New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
+
     Public Sub UpdateTechnical(ByVal SlaveNum As Short)
         MaxCellOUT.Text = Format(MaxCellVolts(SlaveNum), "0.000V")
         ' The fuel indicator is hidden in modes 0 and 99, the modes that show START and RESET, and
@@ -91,7 +93,7 @@ Partial Public Class MainForm
         CellsOUT.Text = Format(CH1CELLS(SlaveNum), "0")
         TempLabel.Text = "Temp ="
         TempLabel.ForeColor = SystemColors.WindowText
-        TempLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 10.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
+        TempLabel.Font = TempLabelFont
 
         ' The 17-element array is replaced by the one Inttobin returns, so only that result's
         ' length matters.
@@ -264,6 +266,7 @@ Partial Public Class MainForm
             OptionsChecksumOUT.Visible = False
             Show4Decimals.Visible = False
             CellDisplayOptions.Visible = False
+            CalOscillator.Visible = False
             FileBackupLibrary.Visible = False
         End If
 
@@ -622,8 +625,8 @@ Partial Public Class MainForm
         If ErrorTXT = "" Then
 
             ' Unlisted codes, including 153 and 158 which read "Available" above, fall back to the
-            ' number held in ErrorCode(SlaveNum), not to Code.
-            ErrorTXT = Format(ErrorCode(SlaveNum), "0")
+            ' number passed in Code.
+            ErrorTXT = Format(Code, "0")
         End If
     End Function
     
