@@ -551,9 +551,9 @@ Partial Public Class MainForm
         If DFile = "" = True Then
             MsgBox("Please use File Save As.", MsgBoxStyle.Information, Title)
         ElseIf True = True Then
-            ' This passes False, so the file is written through CompressXML regardless of the
-            ' extension DFile carries.
-            SaveData(False)
+            ' This passes True when DFile ends in XML, so the file keeps the format its extension
+            ' names.
+            SaveData(UCase(Microsoft.VisualBasic.Right(DFile, 3)) = "XML")
         End If
     End Sub
 
@@ -574,7 +574,7 @@ Partial Public Class MainForm
         ' The dialog opens on the current file name. The filter order puts compressed .CP8 first
         ' as the default.
         SaveDialog.FileName = ShortFileNamewEXT(DFile)
-        SaveDialog.InitialDirectory = Dir(DFile)
+        SaveDialog.InitialDirectory = FileDirectory(DFile)
         SaveDialog.Filter = "Graph (*.CP8)|*.CP8|Uncompressed (*.XML)|*.XML"
         SaveDialog.DefaultExt = "CP8"
         SaveDialog.Title = "Save Graph"
@@ -663,10 +663,6 @@ dosaveas:
             ' NotesTxt placeholder, so the placeholder never ends up in the file.
             If Trim(GraphsWin.Notes.Text) <> GraphsWin.NotesTxt = True Then DataSetChg.Info(0).Notes = Trim(GraphsWin.Notes.Text)
         End If
-        ' From this point HasChanges is False, even if a later write fails. CheckCloseData will
-        ' then no longer prompt for this data.
-        DataSetChg.AcceptChanges()
-
         Try
             ' Timer1 is off for each file write and re-enabled on both the success and the
             ' exception paths. Any new exit path must also turn it back on.
@@ -704,6 +700,8 @@ dosaveas:
 
                     File.Copy(UnCompressedGraph, DFile)
                 Catch ex
+                    SaveData = True
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, Title)
                 End Try
             Else
                 ' CompressXML receives the same failure flag as its third argument. Whatever the
@@ -715,5 +713,8 @@ dosaveas:
         ' This inverts the failure flag into the result. For example, if WriteXml throws, the flag
         ' is True, the copy and compress steps are skipped, and the function returns False.
         SaveData = Not SaveData
+        ' HasChanges is cleared only after a successful save, so CheckCloseData still prompts
+        ' for this data when a write fails.
+        If SaveData = True Then DataSetChg.AcceptChanges()
     End Function
 End Class
