@@ -118,7 +118,7 @@ Partial Public Class MainForm
                     End If
                 End If
 
-            Catch ex As ApplicationException
+            Catch ex As Exception
                 Abort = True
                 MessageBox.Show(ex.Message, "An Error occured during decompression", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
