@@ -27,8 +27,9 @@ Partial Public Class MainForm
         ' the member True with the box unchecked gives False, and every developer-only field is
         ' hidden.
         Dim ShowDeveloper As Boolean = (Me.ShowDeveloper And AdvancedProperties.Checked)
-        ' Only code 12 sets ShowC5Li, and it is used only by the ZeroCharge rule.
+        ' Only code 12 sets ShowC5Li, and among the field rules only ZeroCharge uses it.
         Dim ShowC5Li = (LoadChemistryVal(PresetSelected) = 12)
+        Static OldC5Li As Boolean = False
         ' Advanced fields depend only on the checkbox. Developer fields need the checkbox as well,
         ' so a developer-only field is never shown when an advanced one is hidden.
         Dim ShowAdvanced As Boolean = AdvancedProperties.Checked
@@ -43,7 +44,7 @@ Partial Public Class MainForm
         ' DetailsVisibleChanged is True only when a tracked flag differs from the value stored by
         ' the previous call. For example, switching a preset from chemistry 6 to 7 leaves ShowNiCd
         ' True, so nothing is reapplied unless ForceChange is set.
-        DetailsVisibleChanged = (ShowNiCd <> OldNicad) Or (ShowLead <> OldLead) Or (ShowDeveloper <> OldDEV Or ShowAdvanced <> OldAdvanced Or ShowCommon <> OldCommon)
+        DetailsVisibleChanged = (ShowNiCd <> OldNicad) Or (ShowLead <> OldLead) Or (ShowC5Li <> OldC5Li) Or (ShowDeveloper <> OldDEV Or ShowAdvanced <> OldAdvanced Or ShowCommon <> OldCommon)
         ' The Old values are stored on every call, including calls that skip the update, so the
         ' next comparison always runs against the most recent flags.
         OldNicad = ShowNiCd
@@ -51,6 +52,7 @@ Partial Public Class MainForm
         OldDEV = ShowDeveloper
         OldAdvanced = ShowAdvanced
         OldCommon = ShowCommon
+        OldC5Li = ShowC5Li
         If ForceChange Or DetailsVisibleChanged Then
             ' This is also set True under ForceChange, so after the call the field reports that
             ' the layout was reapplied.
