@@ -141,7 +141,7 @@ Partial Public Class MainForm
         Screen4Example.SelectionLength = 0
         Screen5Example.SelectionLength = 0
         Screen6Example.SelectionLength = 0
-        Screen0Example.SelectionLength = 0
+        Screen7Example.SelectionLength = 0
         Screen8Example.SelectionLength = 0
         Screen9Example.SelectionLength = 0
         Screen10Example.SelectionLength = 0
