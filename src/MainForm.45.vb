@@ -553,7 +553,7 @@ Partial Public Class MainForm
 
                 Select Case True             'LED - CHARGEing in Progress Screen
                     Case TrickleOnly
-                        PresetNameL2AutoTextRAM = PresetNameL2AutoTextRAM & "Set" & PAD(Format(Amps, "0"), 3) & "mA"
+                        PresetNameL2AutoTextRAM = PresetNameL2AutoTextRAM & "Set" & PAD(Format(LoadTrickleCurrentVal(PNum), "0"), 3) & "mA"
                     Case Amps < 1000
                         PresetNameL2AutoTextRAM = PresetNameL2AutoTextRAM & "Set" & PAD(Format(Amps, "0"), 3) & "mA"
 
