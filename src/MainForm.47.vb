@@ -146,7 +146,7 @@ Partial Public Class MainForm
                 End If
 
                 CurrentV = LoadDischargeAmpsVal(EPNum)
-                If CurrentV < 0.001 Then
+                If CurrentV < 0.01 - 0.0001 Then
                     ERR("should be >= 10mA", DischargeAmpsList, DischargeAmpsLabel)
                 End If
                 If CurrentV > 40.01 Then
@@ -421,7 +421,7 @@ Partial Public Class MainForm
                         ERR("should be <= 12", UnbalCellLimitList, UnbalCellLimitLabel)
                     End If
                     If UnbalAutoCellLimit > 6.0 Then
-                        ERR("should be <= 6", CellsList, CellsLabel)
+                        ERR("should be <= 6", UnbalAutoCellLimitList, UnbalAutoCellLimitLabel)
                     End If
                     If CurrentV > UnbalCellLimit Then
                         ERR("should be <= than Unbal Cell Limit", CellsList, CellsLabel)
@@ -480,7 +480,7 @@ Partial Public Class MainForm
                     ' Cell detect max must be at least charge volts plus 50 mV. Example: with
                     ' charge volts at 2.40 V, cell detect max must be 2.45 V or more, and the
                     ' message shows "(2.450V)".
-                    If CurrentV < cv + 0.05 Then
+                    If CurrentV < cv + 0.05 - 0.001 Then
                         ERR("should be >= CHARGE VOLTS + 50mV (" & Format(cv + 0.05, "0.000") & "V)", CellDetectMaxVList, CellDetectMaxVLabel)
                     End If
                     If LoadStoreChgDschVal(EPNum) = 1 Then
@@ -594,7 +594,7 @@ Partial Public Class MainForm
                         ERR("should be <= 8", UnbalCellLimitList, UnbalCellLimitLabel)
                     End If
                     If UnbalAutoCellLimit > 4 Then
-                        ERR("should be <= 4", CellsList, CellsLabel)
+                        ERR("should be <= 4", UnbalAutoCellLimitList, UnbalAutoCellLimitLabel)
                     End If
                     If CurrentV > UnbalCellLimit Then
                         ERR("should be <= Unbal Cell Limit", CellsList, CellsLabel)
@@ -628,7 +628,7 @@ Partial Public Class MainForm
                     If CurrentV > 2.0 + 0.001 Then
                         ERR("should be <= 2V", CellDetectMaxVList, CellDetectMaxVLabel)
                     End If
-                    If CurrentV < cv + 0.05 Then
+                    If CurrentV < cv + 0.05 - 0.001 Then
                         ERR("should be >= CHARGE VOLTS + 50mV (" & Format(cv + 0.05, "0.000") & "V)", CellDetectMaxVList, CellDetectMaxVLabel)
                     End If
                     DischargeMode = LoadCellDetectMinVVal(EPNum)
@@ -805,7 +805,7 @@ Partial Public Class MainForm
                         ERR("should be <= 10", UnbalCellLimitList, UnbalCellLimitLabel)
                     End If
                     If UnbalAutoCellLimit > 5.0 Then
-                        ERR("should be <= 5", CellsList, CellsLabel)
+                        ERR("should be <= 5", UnbalAutoCellLimitList, UnbalAutoCellLimitLabel)
                     End If
                     If CurrentV > UnbalCellLimit Then
                         ERR("should be <= than Unbal Cell Limit", CellsList, CellsLabel)
@@ -839,7 +839,7 @@ Partial Public Class MainForm
                     If CurrentV > 5 + 0.001 Then
                         ERR("should be <= 5V", CellDetectMaxVList, CellDetectMaxVLabel)
                     End If
-                    If CurrentV < cv + 0.05 Then
+                    If CurrentV < cv + 0.05 - 0.001 Then
                         ERR("should be >= CHARGE VOLTS + 50mV (" & Format(cv + 0.05, "0.000") & "V)", CellDetectMaxVList, CellDetectMaxVLabel)
                     End If
                     DischargeMode = LoadCellDetectMinVVal(EPNum)
