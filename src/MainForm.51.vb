@@ -54,6 +54,7 @@ Partial Public Class MainForm
                 CopyPastePreset(CopyPreset, PresetSelected, False)
             Case CutPreset > 0
                 CopyPastePreset(CutPreset, PresetSelected, True)
+                CutPreset = 0
             Case Else
                 MsgBox("There is not preset to paste.", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, Title)
         End Select
@@ -106,6 +107,7 @@ Partial Public Class MainForm
 #Region "Open and Save Preset"
     Private Sub PresetToFile(ByVal Dir As String, ByVal SaveDir As Boolean)
         Dim Cancel As Boolean = False
+        Dim Overwrite As Boolean = False
         ChangePreset(PresetSelected, True)
         SaveDialog.InitialDirectory = Dir
         SaveDialog.FileName = RemoveSpaces(PresetSaveFilename(PresetSelected))
@@ -121,7 +123,7 @@ Partial Public Class MainForm
                 ' save.
                 If MsgBox("File " & SaveDialog.FileName & " already exists." & vbCrLf & vbCrLf & _
                      "Do you want to overwrite it?", MsgBoxStyle.YesNoCancel + MsgBoxStyle.OkOnly, Title) = MsgBoxResult.Yes Then
-                    IO.File.Delete(SaveDialog.FileName)
+                    Overwrite = True
                 Else
                     Cancel = True
                     MsgBox(PresetNumText2(PresetSelected) & " was NOT saved")
@@ -132,11 +134,19 @@ Partial Public Class MainForm
                     Case Not ValidPresetChecksum(PresetSelected, False)
                         MsgBox("Can not save preset to file, because the preset checksum doesn't add up." & vbCrLf & "Please refresh the preset by changing to another one and back.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Title)
                     Case True
+                        Dim OldFile As String = ""
+                        If Overwrite Then
+                            OldFile = IO.Path.GetTempFileName()
+                            IO.File.Copy(SaveDialog.FileName, OldFile, True)
+                            IO.File.Delete(SaveDialog.FileName)
+                        End If
                         If FileSavePresetToFile(SaveDialog.FileName, PresetSelected, False, "", "", System.DateTime.Now, 0L, "") Then
                             WriteStatus(PresetNumText2(PresetSelected) & " Saved")
                         Else
+                            If OldFile <> "" Then IO.File.Copy(OldFile, SaveDialog.FileName, True)
                             MsgBox("ERROR encountered saving preset.", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, Title)
                         End If
+                        If OldFile <> "" Then IO.File.Delete(OldFile)
                 End Select
             End If
         End If
