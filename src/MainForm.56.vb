@@ -430,7 +430,7 @@ Partial Public Class MainForm
                         ' The control goes back to the page recorded for it by
                         ' BackupPresetControls and gets its recorded Y.
                         PresetInitParent(I2).Controls.Add(PropCont(I))
-                        PropCont(I).Location = New Point(PropCont(I).Location.X, PresetInitY(I2) - Properties.VerticalScroll.Value)
+                        PropCont(I).Location = New Point(PropCont(I).Location.X, PresetInitY(I2) - DirectCast(PresetInitParent(I2), ScrollableControl).VerticalScroll.Value)
                     End If
                 End If
             Next
