@@ -182,8 +182,8 @@ Partial Public Class MainForm
         ChargeNumVolts1 = 0
         ChargeSumAmps1 = 0
         ChargeNumAmps1 = 0
-        Dim MaxChargeSetAmps1 As Single = 1000
-        Dim MinChargeSetAmps1 As Single = -1000
+        Dim MaxChargeSetAmps1 As Single = -1000
+        Dim MinChargeSetAmps1 As Single = 1000
         DischargeSumVolts1 = 0
         DischargeNumVolts1 = 0
         DischargeSumAmps1 = 0
@@ -197,8 +197,8 @@ Partial Public Class MainForm
         ChargeNumVolts2 = 0
         ChargeSumAmps2 = 0
         ChargeNumAmps2 = 0
-        Dim MaxChargeSetAmps2 As Single = 1000
-        Dim MinChargeSetAmps2 As Single = -1000
+        Dim MaxChargeSetAmps2 As Single = -1000
+        Dim MinChargeSetAmps2 As Single = 1000
         DischargeSumVolts2 = 0
         DischargeNumVolts2 = 0
         DischargeSumAmps2 = 0
@@ -212,8 +212,8 @@ Partial Public Class MainForm
         ChargeNumVoltsLast = 0
         ChargeSumAmpsLast = 0
         ChargeNumAmpsLast = 0
-        Dim MaxChargeSetAmpsLast As Single = 1000
-        Dim MinChargeSetAmpsLast As Single = -1000
+        Dim MaxChargeSetAmpsLast As Single = -1000
+        Dim MinChargeSetAmpsLast As Single = 1000
         DischargeSumVoltsLast = 0
         DischargeNumVoltsLast = 0
         DischargeSumAmpsLast = 0
@@ -295,7 +295,7 @@ Partial Public Class MainForm
             DataSetChg.Info(0).DischargeAhrCyc1 = DischargeAhrCyc1
             If ChargeNumVolts1 > 0 Then DataSetChg.Info(0).AvgChgVoltsCyc1 = ChargeSumVolts1 / ChargeNumVolts1 Else DataSetChg.Info(0).AvgChgVoltsCyc1 = 0
             If ChargeNumAmps1 > 0 Then DataSetChg.Info(0).AvgChgAmpsCyc1 = ChargeSumAmps1 / ChargeNumAmps1 Else DataSetChg.Info(0).AvgChgAmpsCyc1 = 0
-            DataSetChg.Info(0).ManualAmpsCyc1 = (MaxChargeSetAmps1 > 0 And MinChargeSetAmps1 - MaxChargeSetAmps1 < 0.01)
+            DataSetChg.Info(0).ManualAmpsCyc1 = (MaxChargeSetAmps1 > 0 And MaxChargeSetAmps1 - MinChargeSetAmps1 < 0.01)
             If DischargeNumAmps1 > 0 Then DataSetChg.Info(0).AvgDschAmpsCyc1 = DischargeSumAmps1 / DischargeNumAmps1 Else DataSetChg.Info(0).AvgDschAmpsCyc1 = 0
             If DischargeNumVolts1 > 0 Then DataSetChg.Info(0).AvgDschVoltsCyc1 = DischargeSumVolts1 / DischargeNumVolts1 Else DataSetChg.Info(0).AvgDschVoltsCyc1 = 0
             If ChargeNumIR1 > 0 Then DataSetChg.Info(0).AvgIRCyc1 = ChargeSumIR1 / ChargeNumIR1 Else DataSetChg.Info(0).AvgIRCyc1 = 0
@@ -309,7 +309,7 @@ Partial Public Class MainForm
             DataSetChg.Info(0).DischargeAhrCyc2 = DischargeAhrCyc2
             If ChargeNumVolts2 > 0 Then DataSetChg.Info(0).AvgChgVoltsCyc2 = ChargeSumVolts2 / ChargeNumVolts2 Else DataSetChg.Info(0).AvgChgVoltsCyc2 = 0
             If ChargeNumAmps2 > 0 Then DataSetChg.Info(0).AvgChgAmpsCyc2 = ChargeSumAmps2 / ChargeNumAmps2 Else DataSetChg.Info(0).AvgChgAmpsCyc2 = 0
-            DataSetChg.Info(0).ManualAmpsCyc2 = (MaxChargeSetAmps2 > 0 And MinChargeSetAmps2 - MaxChargeSetAmps2 < 0.01)
+            DataSetChg.Info(0).ManualAmpsCyc2 = (MaxChargeSetAmps2 > 0 And MaxChargeSetAmps2 - MinChargeSetAmps2 < 0.01)
             If DischargeNumAmps2 > 0 Then DataSetChg.Info(0).AvgDschAmpsCyc2 = DischargeSumAmps2 / DischargeNumAmps2 Else DataSetChg.Info(0).AvgDschAmpsCyc2 = 0
             If DischargeNumVolts2 > 0 Then DataSetChg.Info(0).AvgDschVoltsCyc2 = DischargeSumVolts2 / DischargeNumVolts2 Else DataSetChg.Info(0).AvgDschVoltsCyc2 = 0
             If ChargeNumIR2 > 0 Then DataSetChg.Info(0).AvgIRCyc2 = ChargeSumIR2 / ChargeNumIR2 Else DataSetChg.Info(0).AvgIRCyc2 = 0
@@ -319,7 +319,7 @@ Partial Public Class MainForm
             DataSetChg.Info(0).DischargeAhrCycL = DischargeAhrCycL
             If ChargeNumVoltsLast > 0 Then DataSetChg.Info(0).AvgChgVoltsCycL = ChargeSumVoltsLast / ChargeNumVoltsLast Else DataSetChg.Info(0).AvgChgVoltsCycL = 0
             If ChargeNumAmpsLast > 0 Then DataSetChg.Info(0).AvgChgAmpsCycL = ChargeSumAmpsLast / ChargeNumAmpsLast Else DataSetChg.Info(0).AvgChgAmpsCycL = 0
-            DataSetChg.Info(0).ManualAmpsCycL = (MaxChargeSetAmpsLast > 0 And MinChargeSetAmpsLast - MaxChargeSetAmpsLast < 0.01)
+            DataSetChg.Info(0).ManualAmpsCycL = (MaxChargeSetAmpsLast > 0 And MaxChargeSetAmpsLast - MinChargeSetAmpsLast < 0.01)
             If DischargeNumAmpsLast > 0 Then DataSetChg.Info(0).AvgDschAmpsCycL = DischargeSumAmpsLast / DischargeNumAmpsLast Else DataSetChg.Info(0).AvgDschAmpsCycL = 0
             If DischargeNumVoltsLast > 0 Then DataSetChg.Info(0).AvgDschVoltsCycL = DischargeSumVoltsLast / DischargeNumVoltsLast Else DataSetChg.Info(0).AvgDschVoltsCycL = 0
             If ChargeNumIRLast > 0 Then DataSetChg.Info(0).AvgIRCycL = ChargeSumIRLast / ChargeNumIRLast Else DataSetChg.Info(0).AvgIRCycL = 0
@@ -387,7 +387,7 @@ Partial Public Class MainForm
                 ' Cases are tried in order, so this one only sees runs with fewer than 5 cycles
                 ' since the peak. It projects when the last capacity is at or below 98% of the
                 ' peak, for example 2.45 Ah or less against a 2.5 Ah peak.
-                Case (DataSetChg.Info(0).DischargeAhrCycL <= DataSetChg.Info(0).DischargeAhrCycM * 0.98) 'can't calculate at less than 98% capacity remaining
+                Case (CycLastDisharging - CycDischargeMax > 0 And DataSetChg.Info(0).DischargeAhrCycL <= DataSetChg.Info(0).DischargeAhrCycM * 0.98) 'can't calculate at less than 98% capacity remaining
                     DataSetChg.Info(0).CalculatedError = ""
                     DataSetChg.Info(0).CyclesDecreased = CycLastDisharging - CycDischargeMax
                     Dim LifetimeAhAvail As Single = DataSetChg.Info(0).DischargeAhrCycM - DataSetChg.Info(0).DischargeAhrCycL
