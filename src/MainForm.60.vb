@@ -209,6 +209,10 @@ Partial Public Class MainForm
             Catch ex As Exception
             End Try
             Try
+                File.Delete(SubmitWin.TempError)
+            Catch ex As Exception
+            End Try
+            Try
                 My.Computer.Network.DownloadFile(SubmitWin.ErrorLogURL & "Errors.xml", SubmitWin.UnCompressedError, SubmitWin.WebUsername, SubmitWin.WebPassword, False, SubmitWin.WebTimeout, True)
             Catch ex As Exception
                 Abort = True
@@ -381,6 +385,10 @@ Partial Public Class MainForm
                 File.Delete(WebSubmitWin.UnCompressedPreset)
             Catch ex As Exception
             End Try
+            Try
+                File.Delete(WebSubmitWin.TempPreset)
+            Catch ex As Exception
+            End Try
 
             ' DownloadWebFile returns True on success, so Abort is its opposite.
             Abort = Not DownloadWebFile(WebSubmitWin.EnglishPresetURL & "WebPresets.xml", WebSubmitWin.UnCompressedPreset)
@@ -533,10 +541,14 @@ Partial Public Class MainForm
 
         If Abort = False Then
             ' Each byte becomes one character through Chr, so names are read as single-byte text.
-            Do
-                streamchar = responseStream.ReadByte()
-                If streamchar <> (-1) Then list = list + Chr(streamchar)
-            Loop While streamchar <> (-1)
+            Try
+                Do
+                    streamchar = responseStream.ReadByte()
+                    If streamchar <> (-1) Then list = list + Chr(streamchar)
+                Loop While streamchar <> (-1)
+            Catch ex As Exception
+                list = ""
+            End Try
         End If
 
         ' After a failed request both objects are Nothing, and the error from Close is swallowed
