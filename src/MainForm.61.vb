@@ -45,8 +45,14 @@ Partial Public Class MainForm
         ' the table.
         If Not ErrorFound Then
             Try
+                ftpStream.Close()
+                response.Close()
+            Catch ex As Exception
+
+            End Try
+            Try
                 'Create FtpWebRequest object from the server path
-                reqFTP = DirectCast(WebRequest.Create(WebSubmitWin.EnglishGraphURL & Format(DeleteIDNum, "0") & ".xml"), FtpWebRequest)
+                reqFTP = DirectCast(WebRequest.Create(WebSubmitWin.EnglishGraphURL & Format(DeleteIDNum, "000000000") & ".xml"), FtpWebRequest)
                 reqFTP.Method = WebRequestMethods.Ftp.DeleteFile
 
                 'Enter FTP Server credentials
@@ -170,8 +176,17 @@ Partial Public Class MainForm
             reqFTP.UseBinary = True
             reqFTP.Timeout = WebSubmitWin.WebTimeout + WebTimeoutLonger
             reqFTP.Method = WebRequestMethods.Ftp.UploadFile
-            Dim ftpStream As Stream = reqFTP.GetRequestStream()
-            Dim Fs As New FileStream(LFN, FileMode.Open, FileAccess.Read)
+            Dim ftpStream As Stream = Nothing
+            Dim Fs As FileStream = Nothing
+            Try
+                ftpStream = reqFTP.GetRequestStream()
+                Fs = New FileStream(LFN, FileMode.Open, FileAccess.Read)
+            Catch ex As Exception
+                reqFTP.Abort()
+                Me.Timer1.Enabled = True
+                WebBusy = False
+                Return False
+            End Try
             ' Buffer for the uploaded data
             Dim byteBuffer(2047) As Byte
             Dim bytesSoFar As Integer
@@ -209,8 +224,9 @@ Partial Public Class MainForm
             Try
                 ftpStream.Close()
                 ftpStream.Dispose()
+                reqFTP.GetResponse().Close()
             Catch ex As Exception
-
+                ErrorFound = True
             End Try
             Try
                 Fs.Flush()
@@ -281,6 +297,7 @@ Partial Public Class MainForm
                 End Try
             End If
             'setup the file stream
+            Try
             Using response As FtpWebResponse = DirectCast(reqFTP.GetResponse(), FtpWebResponse)
                 Using ftpStream As Stream = response.GetResponseStream()
                     Dim ContLen As String = CStr(response.ContentLength)
@@ -339,6 +356,9 @@ Partial Public Class MainForm
                     ftpStream.Close()
                 End Using 'ftpstream
             End Using 'response
+            Catch ex As Exception
+                ErrorFound = True
+            End Try
         End If
         Me.Timer1.Enabled = True
         WebBusy = False
