@@ -150,14 +150,18 @@ Partial Public Class MainForm
         End Try
 
         If FtpErr = False Then
-            While inLine <> -1
-                inLine = responseStream.ReadByte()
-                If inLine <> -1 Then
-                    ' Each byte becomes one character, so names are read as single-byte text; a
-                    ' trailing CRLF leaves an empty last element.
-                    ErrFileNames = ErrFileNames & Chr(inLine)
-                End If
-            End While
+            Try
+                While inLine <> -1
+                    inLine = responseStream.ReadByte()
+                    If inLine <> -1 Then
+                        ' Each byte becomes one character, so names are read as single-byte text; a
+                        ' trailing CRLF leaves an empty last element.
+                        ErrFileNames = ErrFileNames & Chr(inLine)
+                    End If
+                End While
+            Catch ex As Exception
+                ErrFileNames = ""
+            End Try
         End If
 
         Try
@@ -204,12 +208,16 @@ Partial Public Class MainForm
         End Try
 
         If FtpErr = False Then
-            While inLine <> -1
-                inLine = responseStream.ReadByte()
-                If inLine <> -1 Then
-                    ErrFileNames = ErrFileNames & Chr(inLine)
-                End If
-            End While
+            Try
+                While inLine <> -1
+                    inLine = responseStream.ReadByte()
+                    If inLine <> -1 Then
+                        ErrFileNames = ErrFileNames & Chr(inLine)
+                    End If
+                End While
+            Catch ex As Exception
+                ErrFileNames = ""
+            End Try
         End If
 
         Try
@@ -248,13 +256,13 @@ Partial Public Class MainForm
                     TodayDate = TodayDate.Subtract(DaysBefore)
                     ' Strictly greater than midnight seven days back. Example: today the 10th
                     ' gives "DateTime > #<the 3rd>#", so records from the 3rd itself are excluded.
-                    ErrorLogBindingSource.Filter = "DateTime > #" & TodayDate.ToShortDateString & "#"
+                    ErrorLogBindingSource.Filter = "DateTime > #" & TodayDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Case ErrorLogFilter.SelectedItem.ToString = "Last 30 Days"
                     ' The span comes from TrickleTimeout1Val (30), so changing that constant also
                     ' changes this window.
                     DaysBefore = New TimeSpan(TrickleTimeout1Val, 0, 0, 0)
                     TodayDate = TodayDate.Subtract(DaysBefore)
-                    ErrorLogBindingSource.Filter = "DateTime > #" & TodayDate.ToShortDateString & "#"
+                    ErrorLogBindingSource.Filter = "DateTime > #" & TodayDate.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) & "#"
                 Case ErrorLogFilter.SelectedItem.ToString = "Latest Revision"
                     'Will show all records equal to the latest firmware revision.
                     N = 10000
@@ -269,7 +277,7 @@ Partial Public Class MainForm
                     Loop While N >= 1
 
                     If N > 1 Then
-                        ErrorLogBindingSource.Filter = "Firmware = " & Format(N / 100, "0.00")
+                        ErrorLogBindingSource.Filter = "Firmware = " & (N / 100).ToString("0.00", System.Globalization.CultureInfo.InvariantCulture)
                     End If
 
                 Case Else
