@@ -35,7 +35,7 @@ Partial Public Class MainForm
             IsDefaultString = True
             Dim TempRow As DataSetWeb.WebPresetsRow
             For Each TempRow In DataSetWeb.WebPresets
-                If TempRow.Chemistry = Chemistry Then
+                If Trim$(TempRow.Chemistry) = Chemistry Then
                     ' The DBNull check must come before reading ChgMinutes, because the typed
                     ' property cannot return a null value.
                     If Not (System.DBNull.Value.Equals(TempRow.Item("ChgMinutes"))) Then
@@ -59,7 +59,7 @@ Partial Public Class MainForm
         If Chemistry <> "" Then
             ' Single quotes are doubled so a name like O'Brien becomes 'O''Brien' and stays one
             ' literal in the row filter expression.
-            results = "Chemistry = '" + Chemistry.Replace("'", "''") + "'"
+            results = "Trim(Chemistry) = '" + Chemistry.Replace("'", "''") + "'"
         End If
         If BrandName = "" Then
             ' A column is hidden once its value is fixed by the tree choice, because every shown
@@ -67,13 +67,13 @@ Partial Public Class MainForm
             DataGridWeb.Columns("BrandNameDataGridViewTextBoxColumn").Visible = True
         Else
             DataGridWeb.Columns("BrandNameDataGridViewTextBoxColumn").Visible = False
-            results += " And BrandName = '" + BrandName.Replace("'", "''") + "'"
+            results += " And Trim(BrandName) = '" + BrandName.Replace("'", "''") + "'"
         End If
         If RatedCapacity = "" Then
             DataGridWeb.Columns("RatedCapacityDataGridViewTextBoxColumn").Visible = True
         Else
             DataGridWeb.Columns("RatedCapacityDataGridViewTextBoxColumn").Visible = False
-            results += " And RatedCapacity = '" + RatedCapacity.Replace("'", "''") + "'"
+            results += " And Trim(RatedCapacity) = '" + RatedCapacity.Replace("'", "''") + "'"
         End If
         ' Only the first matching case runs; "Select a Filter" adds no clause.
         Select Case True
@@ -151,7 +151,7 @@ Partial Public Class MainForm
             Dim BrandNames(0) As String
             BrandNames(0) = ""
             For Each TempRow As DataSetWeb.WebPresetsRow In DataSetWeb.WebPresets
-                If TempRow.Chemistry = Item1 Then
+                If Trim$(TempRow.Chemistry) = Item1 Then
                     If TempRow.BrandName <> "" Then
                         Dim Add As Boolean = True
                         Dim TempString As String = Trim$(TempRow.BrandName)
@@ -182,7 +182,7 @@ Partial Public Class MainForm
                     Caparray(0) = ""
                     'Now We need to grab all Cap Values for the brand  chem
                     For Each TempRow As DataSetWeb.WebPresetsRow In DataSetWeb.WebPresets
-                        If TempRow.Chemistry = Item1 And TempRow.BrandName = Item2 Then
+                        If Trim$(TempRow.Chemistry) = Item1 And Trim$(TempRow.BrandName) = Item2 Then
                             If TempRow.RatedCapacity <> "" Then
                                 Dim Add As Boolean = True
                                 Dim TempString As String = Trim$(TempRow.RatedCapacity)
@@ -260,7 +260,7 @@ Partial Public Class MainForm
             Dim BrandNames(0) As String
             BrandNames(0) = ""
             For Each TempRow As DataSetWeb.WebPresetsRow In DataSetWeb.WebPresets
-                If TempRow.Chemistry = Item1 Then
+                If Trim$(TempRow.Chemistry) = Item1 Then
                     If TempRow.BrandName <> "" Then
                         Dim Add As Boolean = True
                         Dim TempString As String = Trim$(TempRow.BrandName)
@@ -289,7 +289,7 @@ Partial Public Class MainForm
                     Caparray(0) = ""
                     'Now We need to grab all Cap Values for the brand  chem
                     For Each TempRow As DataSetWeb.WebPresetsRow In DataSetWeb.WebPresets
-                        If TempRow.Chemistry = Item1 And TempRow.BrandName = Item2 Then
+                        If Trim$(TempRow.Chemistry) = Item1 And Trim$(TempRow.BrandName) = Item2 Then
                             If TempRow.RatedCapacity <> "" Then
                                 Dim Add As Boolean = True
                                 Dim TempString As String = Trim$(TempRow.RatedCapacity)
@@ -358,7 +358,7 @@ Partial Public Class MainForm
 
     Private Sub ExportText_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportText.Click
         SaveDialog.FileName = ShortFileNamewoEXT(DFile) + ".txt"
-        SaveDialog.InitialDirectory = Dir(DFile)
+        SaveDialog.InitialDirectory = FileDirectory(DFile)
         SaveDialog.Filter = "Text Document (*.txt)|*.txt"
         SaveDialog.DefaultExt = "txt"
         SaveDialog.Title = "Export Graph"
