@@ -41,7 +41,7 @@ Public Class Script
             SecCNT = SecCNT + 1
             ' SetSec below 1 (at start, after a reset or a bad line) reads a new line at once.
             If SecCNT > SetSec Or SetSec < 1 Then
-                SecCNT = 0
+                SecCNT = 1
                 ' At most 10 lines are read per second, and blank lines and jumps use up tries.
                 For CNT1 = 1 To 10
                     LineNum = LineNum + 1
@@ -56,12 +56,12 @@ Public Class Script
                                 ErrorOUT.Text = "ERROR:  Infinite ENDCYCLE" : CNT1 = 12
                             Else
                                 'Find last ENDCYCLE or first line
-                                For CNT2 = 1 To 30
+                                For CNT2 = 1 To LineNum
                                     LineNum = LineNum - 1
                                     InVal = ReadLine(SetAmps, SetSec)
                                     If InVal = 3 Or LineNum = 1 Then
                                         If LineNum = 1 Then LineNum = 0
-                                        CNT2 = 32
+                                        Exit For
                                     End If
                                 Next
                             End If
@@ -72,8 +72,8 @@ Public Class Script
                         Case 99
                             SetAmps = 0 : LastSetAmps = 0 : SetSec = 0
                     End Select
-                    If CNT1 = 11 Then ErrorOUT.Text = "ERROR: Too many blank lines"
                 Next
+                If CNT1 = 11 Then ErrorOUT.Text = "ERROR: Too many blank lines"
             End If
         End If
         ClearBut.Enabled = (ErrorOUT.Text <> "")
