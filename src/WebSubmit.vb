@@ -53,6 +53,7 @@ Public Class WebSubmit
     Private Sub UploadBut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UploadBut.Click
         Dim temp As Single
         Dim ErrorGuard As Boolean = False
+        Dim PresetsSaved As Boolean = False
         Dim CostPerWh As Single = 0
 
         Dim CostPerCell As Single = ValNoDollar(CostPerCellBox.Text)
@@ -109,6 +110,7 @@ Public Class WebSubmit
                     Next
                     MainForm.DataSetWeb.WebPresets.Clear()
                     MainForm.DataSetWeb.WebPresets.AcceptChanges()
+                    PresetsSaved = True
 
                     ' save the username into the registry
                     If Trim(UserNameBox.Text) <> "" Then
@@ -189,7 +191,7 @@ Public Class WebSubmit
                     End Try
                 End If
 
-                If ErrorGuard = False Then
+                If PresetsSaved Then
                     For Each OldRow2 As DataSetWeb.WebPresets2Row In MainForm.DataSetWeb.WebPresets2
                         If MainForm.DataSetWeb.WebPresets.Rows.Contains(OldRow2.CRC32) = False Then
                             MainForm.DataSetWeb.WebPresets.ImportRow(OldRow2)
@@ -458,7 +460,7 @@ Public Class WebSubmit
                     If Not DBNull.Value.Equals(MyRow.RatedDschC) Then
                         RatedDschC.Text = MyRow.RatedDschC
                     End If
-                    If Not DBNull.Value.Equals(MyRow.CostPerCell) Then
+                    If Not MyRow.IsNull("CostPerCell") Then
                         PackCostBox.Text = Format(MyRow.CostPerCell * Cells, "$0.00")
                         CostPerCellBox.Text = Format(MyRow.CostPerCell, "$0.00")
                     End If
