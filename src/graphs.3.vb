@@ -587,6 +587,8 @@ Partial Public Class Graphs
                     End If
 
                     GRPH.DrawRectangle(aPen, X1, Y1, Math.Abs(MouseLoc_RawX - UpperLeft_RawX), Math.Abs(MouseLoc_Rawy - UpperLeft_Rawy))
+                    GRPH.Dispose()
+                    aPen.Dispose()
                     ZoomBoxShowing = True
                     ' The count is capped so that long drags cannot overflow it. MouseUp requires
                     ' at least 5.
