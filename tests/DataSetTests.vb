@@ -48,6 +48,33 @@ Public Class DataSetTests
         End Try
     End Sub
 
+    ' File > Save writes the open graph again in the format its name gives, and a save that fails
+    ' says so and keeps the changes that closing the graph asks about.
+    <Fact>
+    Public Sub FileSaveKeepsTheFormatOfTheNameAndAFailedSaveKeepsTheChanges()
+        Dim f As New MainForm
+        Try
+            InfoRow(f.DataSetChg.Info, 6)
+            DataRow(f, 2)
+            MainForm.DFile = Path.Combine(Path.GetTempPath(), "DataSetTests.XML")
+            Run(f, "FileSave_Click", Nothing, EventArgs.Empty)
+            Dim Saved As New DataSetChg
+            Saved.ReadXml(MainForm.DFile)
+            Assert.Equal(2, Saved.Data(0).Cycle)
+
+            DataRow(f, 3)
+            MainForm.DFile = Path.Combine(Path.GetTempPath(), "no such folder", "DataSetTests.XML")
+            Using Answer As New ModalAnswer()
+                Assert.False(CBool(Run(f, "SaveData", True)))
+                Assert.NotEmpty(Answer.Closed)
+            End Using
+            Assert.True(f.DataSetChg.HasChanges())
+        Finally
+            f.GraphsWin.Hide()
+            f.Dispose()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub GraphPresetLoadsIntoTheSelectedPresetAndTheOpenGraphStays()
         Dim f As New MainForm
