@@ -52,7 +52,7 @@ Partial Public Class Graphs
         Dim yp, yp2 As Integer
 
 
-        Dim countyyy As Short
+        Dim ExpNum As Short
 
         Dim valposition As Single
 
@@ -201,21 +201,21 @@ Partial Public Class Graphs
 
         End Select
 
-        For countyyy = 0 To MainForm.DataSetChg.Info.Rows.Count - 1 'loops thru all slaves
+        For ExpNum = 0 To MainForm.DataSetChg.Info.Rows.Count - 1 'loops thru all slaves
 
             ' GetInfo must run before the filter is set, because the filter uses SlaveNum as it
             ' stands after the call.
-            GetInfo(countyyy) 'goes to line in database where correct slave info is available
+            GetInfo(ExpNum) 'goes to line in database where correct slave info is available
 
             MainForm.GraphBindingSource.Filter = "SlaveNum = " & Format(SlaveNum, "0")
 
-            If countyyy = 0 Then
+            If ExpNum = 0 Then
                 g.DrawString("Pack Voltage", graph_font, CellBrush(1), 80, 28)
 
             Else
                 ' The main unit's legend sits at y = 28. Each expansion unit goes 20 pixels lower:
                 ' unit 1 at 48, unit 2 at 68.
-                g.DrawString("Pack Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(countyyy + 1), 80, (countyyy * 20) - 12 + T_Margin)
+                g.DrawString("Pack Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush(ExpNum + 1), 80, (ExpNum * 20) - 12 + T_Margin)
             End If
 
             If MainForm.GraphBindingSource.Count > 0 Then
@@ -268,7 +268,7 @@ Partial Public Class Graphs
                     ' A segment is drawn only if both ends lie in the range. A run that stays
                     ' outside is left blank rather than clipped.
                     If v1 >= BotVal And v1 <= TopVal And v2 >= BotVal And v2 <= TopVal Then
-                        g.DrawLine(CellPen(countyyy + 1), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
+                        g.DrawLine(CellPen(ExpNum + 1), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
                     End If
                     Yvalx = Yvalx + yStep
                 Next
@@ -306,7 +306,7 @@ Partial Public Class Graphs
 
         Dim yStep As Single
         Dim yVal As Single
-        Dim yvvv As Single
+        Dim valposition As Single
         Dim yLast, yLast1 As Single
         Dim v1, v11, v2, v22 As Single
         Dim MyPen As Pen = New Pen(GridColorDialog.Color, 1)
@@ -327,11 +327,11 @@ Partial Public Class Graphs
         Dim yp, yp2 As Integer
 
 
-        Dim countyyy As Short
+        Dim ExpNum As Short
 
         Dim valtextplacement As Single
 
-        Dim vtage202 As Single
+        Dim YVal22 As Single
 
         Dim YVal2 As Single
         Dim TopVal, BotVal As Single
@@ -351,7 +351,7 @@ Partial Public Class Graphs
             MaxYFull = 0
         End If
 
-        yvvv = TopVal
+        valposition = TopVal
 
 
         valtextplacement = 50
@@ -371,12 +371,12 @@ Partial Public Class Graphs
             MyPen2.Dispose()
             MyPen2 = New Pen(ShadeLine(i * 3, GridColorDialog.Color), 2)
             If i / 5 = Int(i / 5) Then
-                g.DrawString(ScaleVolts(yvvv, TopVal), graph_font, ColorBrush(TextColorDialog.Color), 5.0, valtextplacement)
+                g.DrawString(ScaleVolts(valposition, TopVal), graph_font, ColorBrush(TextColorDialog.Color), 5.0, valtextplacement)
                 g.DrawLine(MyPen2, 60, valtextplacement + 7, PageW - 30 - 30.0F, valtextplacement + 7)
             Else
                 g.DrawLine(MyPen, 60, valtextplacement + 7, PageW - 30 - 30.0F, valtextplacement + 7)
             End If
-            yvvv = yvvv - TickSpacing
+            valposition = valposition - TickSpacing
             valtextplacement = valtextplacement + (PageH - 60 - B_Margin - T_Margin) / 22
         Next
 
@@ -449,15 +449,15 @@ Partial Public Class Graphs
 
         End Select
 
-        For countyyy = 0 To MainForm.DataSetChg.Info.Rows.Count - 1 'loops thru all slaves
+        For ExpNum = 0 To MainForm.DataSetChg.Info.Rows.Count - 1 'loops thru all slaves
 
-            GetInfo(countyyy) 'goes to line in database where correct slave info is available
+            GetInfo(ExpNum) 'goes to line in database where correct slave info is available
 
             ' SlaveNum must already have been set by GetInfo for the filter to select this unit's
             ' rows.
             MainForm.GraphBindingSource.Filter = "SlaveNum = " & Format(SlaveNum, "0")
 
-            If countyyy = 0 Then
+            If ExpNum = 0 Then
 
                 g.DrawString("Supply Voltage", graph_font, CellBrush(1), 80, 28)
                 g.DrawString("Loaded Supply Voltage", graph_font, CellBrush(2), 210, 28)
@@ -468,8 +468,8 @@ Partial Public Class Graphs
 
                 ' Each unit takes a pair of colours, 2n + 1 for supply and 2n + 2 for loaded
                 ' supply, so units do not share a colour.
-                g.DrawString("Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush((countyyy * 2) + 1), 80, countyyy * 20 - 12 + T_Margin)
-                g.DrawString("Loaded Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush((countyyy * 2) + 2), 210, countyyy * 20 - 12 + T_Margin)
+                g.DrawString("Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush((ExpNum * 2) + 1), 80, ExpNum * 20 - 12 + T_Margin)
+                g.DrawString("Loaded Supply Voltage Exp " & Format(SlaveNum, "0"), graph_font, CellBrush((ExpNum * 2) + 2), 210, ExpNum * 20 - 12 + T_Margin)
 
             End If
 
@@ -492,7 +492,7 @@ Partial Public Class Graphs
                 yLast = SupplyVolts(0)
                 yLast1 = LSupplyVolts(0)
                 YVal2 = SupplyVolts(CInt(yStep))
-                vtage202 = LSupplyVolts(CInt(yStep))
+                YVal22 = LSupplyVolts(CInt(yStep))
                 For i = 64 To PageW - 30 - 30.0F Step 4
 
                     v1 = SupplyVolts(CInt(Yvalx))
@@ -514,7 +514,7 @@ Partial Public Class Graphs
                     yp2 = Int((TopVal - v2) * yVal)
 
                     If v1 >= BotVal And v1 <= TopVal And v2 >= BotVal And v2 <= TopVal Then
-                        g.DrawLine(CellPen((countyyy * 2) + 1), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
+                        g.DrawLine(CellPen((ExpNum * 2) + 1), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
 
                     End If
 
@@ -527,19 +527,19 @@ Partial Public Class Graphs
                     If v11 > TopVal And yLast1 < TopVal Then v11 = TopVal
                     If v11 > BotVal And yLast1 < BotVal Then v11 = BotVal
                     If v11 < TopVal And yLast1 > TopVal Then v11 = TopVal
-                    If v22 < BotVal And vtage202 > BotVal Then v22 = BotVal
-                    If v22 > TopVal And vtage202 < TopVal Then v22 = TopVal
-                    If v22 > BotVal And vtage202 < BotVal Then v22 = BotVal
-                    If v22 < TopVal And vtage202 > TopVal Then v22 = TopVal
+                    If v22 < BotVal And YVal22 > BotVal Then v22 = BotVal
+                    If v22 > TopVal And YVal22 < TopVal Then v22 = TopVal
+                    If v22 > BotVal And YVal22 < BotVal Then v22 = BotVal
+                    If v22 < TopVal And YVal22 > TopVal Then v22 = TopVal
 
                     yLast1 = v11
-                    vtage202 = v22
+                    YVal22 = v22
 
                     yp = Int((TopVal - v11) * yVal)
                     yp2 = Int((TopVal - v22) * yVal)
 
                     If v11 >= BotVal And v11 <= TopVal And v22 >= BotVal And v22 <= TopVal Then
-                        g.DrawLine(CellPen((countyyy * 2) + 2), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
+                        g.DrawLine(CellPen((ExpNum * 2) + 2), i - 4, yp + T_Margin + 17, i, yp2 + T_Margin + 17)
 
                     End If
 
