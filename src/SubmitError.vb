@@ -289,12 +289,12 @@ Public Class SubmitError
         MainForm.EEPROM(94) = MainForm.EEPROMlsb(94) + 256 * MainForm.EEPROMmsb(94)
     End Sub
     Private Sub Const16bit(ByVal X As Integer, ByVal Pos As Short)
-        Dim MSddd As Integer
-        Dim LSddd As Integer
-        MSddd = Int(X / 256)
-        LSddd = X - MSddd * 256
-        MainForm.MSInBytes(0, Pos) = MSddd
-        MainForm.MSInBytes(0, Pos + 1) = LSddd
+        Dim MSByte As Integer
+        Dim LSByte As Integer
+        MSByte = Int(X / 256)
+        LSByte = X - MSByte * 256
+        MainForm.MSInBytes(0, Pos) = MSByte
+        MainForm.MSInBytes(0, Pos + 1) = LSByte
     End Sub
     Private Sub Var16bit(ByVal Addr As Integer, ByVal Pos As Short)
         ' Addresses outside the dump, or odd ones, still write two zero bytes, so the slot width
