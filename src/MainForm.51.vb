@@ -138,7 +138,6 @@ Partial Public Class MainForm
                         If Overwrite Then
                             OldFile = IO.Path.GetTempFileName()
                             IO.File.Copy(SaveDialog.FileName, OldFile, True)
-                            IO.File.Delete(SaveDialog.FileName)
                         End If
                         If FileSavePresetToFile(SaveDialog.FileName, PresetSelected, False, "", "", System.DateTime.Now, 0L, "") Then
                             WriteStatus(PresetNumText2(PresetSelected) & " Saved")
