@@ -29,7 +29,6 @@ Partial Public Class MainForm
         Dim ShowDeveloper As Boolean = (Me.ShowDeveloper And AdvancedProperties.Checked)
         ' Only code 12 sets ShowC5Li, and among the field rules only ZeroCharge uses it.
         Dim ShowC5Li = (LoadChemistryVal(PresetSelected) = 12)
-        Static OldC5Li As Boolean = False
         ' Advanced fields depend only on the checkbox. Developer fields need the checkbox as well,
         ' so a developer-only field is never shown when an advanced one is hidden.
         Dim ShowAdvanced As Boolean = AdvancedProperties.Checked

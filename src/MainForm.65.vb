@@ -54,7 +54,7 @@ Partial Public Class MainForm
     Private LastPresetTab As TabPage
     Public PresetErrors As Boolean
     'Visibility flags of the previous UpdateDetailsVisible call (MainForm.40).
-    Private OldNicad, OldLead, OldDEV, OldAdvanced, OldCommon As Boolean
+    Private OldNicad, OldLead, OldC5Li, OldDEV, OldAdvanced, OldCommon As Boolean
 
     ''' <summary>
     ''' The unit polled or shown after SlaveNum: the next expansion channel set in the master's
