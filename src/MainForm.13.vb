@@ -372,6 +372,7 @@ Partial Public Class MainForm
                         Return
                     End If
                 End If
+                If Not ReadFlag Then WriteLog("No FIRMWARE_ACK response") : Return
 
                 WriteStatus("Programming Firmware")
                 WriteLog("Programming Firmware V" + Format$(UpdateVersion / 100, "0.00"))
@@ -490,6 +491,7 @@ Partial Public Class MainForm
                         Return
                     End If
                 End If
+                If Not ReadFlag Then WriteLog("No PL_FIRMWARE_ACK response") : Return
 
 
                 CodeRec = Nothing

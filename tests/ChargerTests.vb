@@ -36,6 +36,37 @@ Public Class ChargerTests
         End Try
     End Sub
 
+    ' A charger that does not answer the download command is sent no page, by either update.
+    <Fact>
+    Public Sub UpdateWithNoAnswerSendsNoPage()
+        Dim f As New MainForm
+        ' socat killed leaves its links, and does not start over them.
+        IO.File.Delete("/tmp/silent-port") : IO.File.Delete("/tmp/silent-far")
+        Dim Pair As Process = Process.Start("socat", "pty,raw,echo=0,link=/tmp/silent-port pty,raw,echo=0,link=/tmp/silent-far")
+        Dim PowerlabFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "PLE8_02_00.frw")
+        Try
+            Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+            IO.File.WriteAllBytes(PowerlabFile, New Byte(511) {})
+            Do Until IO.File.Exists("/tmp/silent-far")
+                Threading.Thread.Sleep(100)
+            Loop
+            Using FarEnd As New IO.FileStream("/tmp/silent-far", IO.FileMode.Open)
+                f.SerialPort1.PortName = "/tmp/silent-port"
+                f.SerialPort1.Open()
+                f.UpdateVersion = 412
+                Run(f, "StartUpdate")
+                Assert.False(MainForm.SendCode)
+                Run(f, "StartPowerlabUpdate")
+                Assert.False(MainForm.SendCode)
+            End Using
+        Finally
+            f.SerialPort1.Close()
+            f.Dispose()
+            Pair.Kill()
+            IO.File.Delete(PowerlabFile)
+        End Try
+    End Sub
+
     ' Picking the charger's port in the list, once Load is done, saves it and opens it with a
     ' poll; the next status frame decodes into the stand-in's state: 4 cells on a 24 V supply.
     <Fact>
