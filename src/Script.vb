@@ -1,5 +1,5 @@
 Public Class Script
-    Public LineNum, SecCNT As Short
+    Public LineNum As Short, SecCNT As Integer
     Public SetSec As Integer
     Public SetAmps, LastSetAmps As Single
     Public EndofTest As Boolean
@@ -89,7 +89,7 @@ Public Class Script
     ''' and Sec set), 3 for ENDCYCLE, 4 for ENDTEST and 99 for a bad line with ErrorOUT set. LineNum
     ''' counts from 1; 0 and 1 both read the first line.
     ''' </summary>
-    Public Function ReadLine(ByRef Amps As Single, ByRef Sec As Short) As Short
+    Public Function ReadLine(ByRef Amps As Single, ByRef Sec As Integer) As Short
         Dim Temp1, LType, SLine, ELine As Short
         Dim Temp2 As String
         Dim LetLine As Char
