@@ -531,9 +531,7 @@ Partial Public Class MainForm
                 Status.Text = "Wait for Button Press"
                 OutputLineMode = "Wait"
 
-            ' This is checked after the fixed mode numbers, so it applies only when
-            ' TrickleTimeout1Val matches none of them.
-            Case Mode(SlaveNum) = TrickleTimeout1Val
+            Case Mode(SlaveNum) = SLAVE_MODE
                 Status.Text = "Slave Mode"
                 OutputLineMode = "Slave"
 
